@@ -175,4 +175,10 @@ Partial Public Class Form1
 
         End Sub
     End Class
+    ''' <summary>A row's multiplier: the factor (ch) and the decimal places shown (precisione, -1 when unset).</summary>
+    Public Structure moltiplicatore
+        Public ch As Decimal
+        Public precisione As Integer
+    End Structure
+
 End Class

@@ -19,7 +19,6 @@ Partial Public Class Form1
     Inherits MetroFramework.Forms.MetroForm
 
     Public Shared SupportLocalDir As String = Application.StartupPath & "\Support"
-    Public Property CanNavigateSearchResult As Boolean
 
     ''' <summary>
     ''' Returns the Form1 already open if there is one; otherwise falls back to the VB default

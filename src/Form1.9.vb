@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     Dim ServiceControlNotPresent As Boolean = False
     Dim iECURequestedLEFID As Integer = -1
-    Dim at As New Comandi_AT(CByte(119))
+    Friend at As New Comandi_AT(CByte(119))
     Private xShowMasterControl As Boolean = False
     Private xShowServiceControl As Boolean = False
     Public OEM_SOFT As Integer = -1
@@ -16,12 +16,12 @@ Partial Public Class Form1
     Dim iUiShowPreloaderMinWait As Integer = 300
     Dim iDropDownOffsetBeforeSlots As Integer = 0
 
-    Dim StopLoad As Boolean = False
+    Friend StopLoad As Boolean = False
 
     'aggiornamento
     Dim tmpDownDir As String = System.Windows.Forms.Application.StartupPath + "\tmpdownload"
 
-    Dim initing As Boolean = False
+    Friend initing As Boolean = False
     Dim rebooting As Boolean = False
     Dim runTimer As Boolean = True
 
@@ -60,9 +60,9 @@ Partial Public Class Form1
     Dim KIWI_LEF_UIDS As New Dictionary(Of String, Integer) From {{"KWSAFE", 1}, {"KWCA1", 2}}
     Dim HotkeyA As Boolean = False
     Dim HotkeyT As Boolean = False
-    Dim allowMaster As Boolean = False
-    Dim allowService As Boolean = False
-    Dim allowMasterVerbose As Boolean = False
+    Friend allowMaster As Boolean = False
+    Friend allowService As Boolean = False
+    Friend allowMasterVerbose As Boolean = False
     Dim bMngAlarmAlertOnce As Boolean = False
 
     'begin search var

@@ -87,10 +87,6 @@ Partial Public Class Form1
     ''' and an empty list has no valid index.
     ''' </summary>
     Public searchParResult As List(Of Tuple(Of Int32, Int32))
-    ''' <summary>
-    ''' This is an auto-implemented property, so it is False until it is set.
-    ''' </summary>
-    Public Property CanNavigateSearchResult As Boolean
 
     Private firstNetVar As NetVariable
 

@@ -1,0 +1,2 @@
+Public Class CollectionBox
+End Class

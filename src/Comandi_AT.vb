@@ -1,0 +1,4 @@
+Public Class Comandi_AT
+    Public Sub New(node As Byte)
+    End Sub
+End Class

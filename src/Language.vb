@@ -1,0 +1,3 @@
+Module Language
+    Public mui As GR_muidbinterface.Interfaccia_dbTraduzioni
+End Module

@@ -1,0 +1,2 @@
+Module TALRATIX_CAN_COMM
+End Module

@@ -1,0 +1,2 @@
+Module WAC
+End Module

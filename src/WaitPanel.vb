@@ -1,0 +1,4 @@
+Module WaitPanel
+    Public Class PleaseWaitPanel
+    End Class
+End Module

@@ -1,0 +1,2 @@
+Module updater
+End Module

@@ -1,0 +1,4 @@
+Namespace GR_muidbinterface
+    Public Class Interfaccia_dbTraduzioni
+    End Class
+End Namespace
