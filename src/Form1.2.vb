@@ -160,8 +160,8 @@ Partial Public Class Form1
         SlotUtils.checkSlotMigrationFromOldDB()
         loadSalvataggi()
         pullWACIPHistory()
-        Me.Icon = My.Resources.icona_eltatix
-        Me.PictureBoxLogo.BackgroundImage = My.Resources.ELTATIX_logo_transparent
+        Me.Icon = My.Resources.icona_talratix
+        Me.PictureBoxLogo.BackgroundImage = My.Resources.LUC_logo_transparent
         Me.PictureBoxConnect.BackgroundImage = My.Resources.play
         Me.ExtraToolStripMenuItem.DropDownItems.Clear()
 
@@ -183,6 +183,9 @@ Partial Public Class Form1
         ' Must run after the menus are hidden above. The password it applies sets
         ' allowMaster/allowService, which showEdit and loadExtraUI rely on further down.
         checkStartArguments()
+        Sec_Init()
+        mngExpireLicenseBanner()
+        loadImages()
         Me.StyleManager = MetroStyleManager
         Me.Refresh()
         ButtonRefreshPCAN_Click(Nothing, Nothing)
@@ -196,7 +199,7 @@ Partial Public Class Form1
         Me.ComboBoxPCANBAUD.SelectedIndex = 0
         showEdit(allowMaster, allowService, False)
         Me.Text = SW_VERSION
-        If UPDATE.Length > 0 Then Me.Text &= " - " & UPDATE
+        If SW_REVISION.Length > 0 Then Me.Text &= " - " & SW_REVISION
         updater.doUpdateDownloadTask(False, False)
         initNetConstants()
         alarmSw.Reset()

@@ -161,7 +161,7 @@ Partial Public Class Form1
             If d.Exists Then
                 m = d.GetFiles("Supremo*.exe")
             End If
-            If IO.Directory.Exists(SupportLocalDir) AndAlso Not IsNothing(m) AndAlso m.Length > 0 Then
+            If System.IO.Directory.Exists(SupportLocalDir) AndAlso Not IsNothing(m) AndAlso m.Length > 0 Then
                 Process.Start(m(0).FullName)
             Else
                 ' A call with both arguments Nothing reports the failure instead of starting
@@ -196,9 +196,9 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub InformazioniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InformazioniToolStripMenuItem.Click
-        FormInfo.Show()
-        FormInfo.BringToFront()
-        manageTheme(My.Settings.uiTheme, FormInfo)
+        FormInfoService.Show()
+        FormInfoService.BringToFront()
+        manageTheme(My.Settings.uiTheme, FormInfoService)
     End Sub
     Private Sub WiFiViaWACToolStripMenuItem_CheckedChanged(sender As Object, e As EventArgs) Handles CANBusViaPEAKToolStripMenuItem.Click, WiFiViaWACToolStripMenuItem.Click, PortaCOMUSBToolStripMenuItem.Click, CANBusSerialeViaPEAKToolStripMenuItem.Click
         ' Setting Checked and clicking slots below can raise these handlers again; the flag makes

@@ -22,7 +22,7 @@ Partial Class FormInfoService
     'Non modificarla nell'editor del codice.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormInfo))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormInfoService))
         Me.FlowLayoutPanelOEMControl = New System.Windows.Forms.FlowLayoutPanel()
         Me.SuspendLayout()
         '

@@ -54,6 +54,7 @@ Module FunzioniVarie
         arr(arr.Length - 1) = item
     End Sub
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub AddRange(Of T)(ByRef arr As T(), ByVal items As T())
         For Each i In items
             Add(arr, i)

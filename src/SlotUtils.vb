@@ -8,11 +8,11 @@ Module SlotUtils
     Dim dbFile As String = Application.StartupPath & "/slots.db"
     Sub checkSlotMigrationFromOldDB()
         If Not File.Exists(dbFile) Then
-            saveSlots = My.Settings.Slots
+            saveSlots = If(My.Settings.Slots, New StringCollection)
             writeSlotsToDB()
             ' Cleared only after the write, so the slots are already in the file before the old
             ' store is emptied.
-            My.Settings.Slots.Clear()
+            My.Settings.Slots?.Clear()
             My.Settings.Save()
         End If
     End Sub

@@ -24,3 +24,15 @@ Module defines
     Public Const lexextensionCan As String = ".lexcan"
     Public Const lexextensionCom As String = ".lexcom"
 End Module
+
+''' <summary>The build that the licence check sets in OEM_SOFT (12: the " LTD" distributor build).</summary>
+Public Enum OEM
+    ELTATIX = 12
+End Enum
+
+''' <summary>The access level of a section, as its slot row stores it.</summary>
+Public Enum ACCESS_LEVEL
+    CLIENT_APPLICATION = 0
+    CLIENT_SERVICE = 1
+    CLIENT_FACTORY = 2
+End Enum
