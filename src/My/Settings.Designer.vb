@@ -269,6 +269,15 @@ Namespace My
                 Me("customLogo") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:47080/")>  _
+        Public ReadOnly Property UpdateServerUrl() As String
+            Get
+                Return CType(Me("UpdateServerUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
