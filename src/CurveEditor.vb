@@ -238,7 +238,7 @@ Public Class CurveEditor
 
         End If
 
-        If Not IsNothing(minimum) And Not IsNothing(maximum) Then
+        If minimum <> maximum Then
             Chart1.ChartAreas(0).AxisX.Minimum = minimum.X
             Chart1.ChartAreas(0).AxisY.Minimum = minimum.Y
             Chart1.ChartAreas(0).AxisX.Maximum = maximum.X

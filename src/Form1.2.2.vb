@@ -212,6 +212,8 @@ Partial Public Class Form1
         Me.ColumnOffset.Visible = master
         Me.ColumnNotes.Visible = master
         Me.ColumnVarType.Visible = master
+        Me.ColumnGetVal.Visible = master
+        Me.ColumnSetVal.Visible = master
     End Sub
 
 #End Region

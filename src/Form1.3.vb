@@ -440,6 +440,8 @@ Partial Public Class Form1
                 ' reply.
                 If KIWI_LEF_UIDS.ContainsKey(rxA(0)) Then
                     iECURequestedLEFID = KIWI_LEF_UIDS(rxA(0))
+                Else
+                    iECURequestedLEFID = -1
                 End If
             Else
                 ' Both level tabs are removed first, then added back only when their password is 0

@@ -1,0 +1,170 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+Imports System.Threading
+Imports TALRATIX
+
+''' <summary>CAN through the PEAK adapter: Form1's connect path against EcuSim, and the ECU protocol's
+''' error paths against a scripted node on the virtual bus.</summary>
+Public Class CanTests
+    Private ReadOnly shown As New List(Of String)
+    Private WithEvents answerer As New Windows.Forms.Timer With {.Interval = 100}
+
+    ' Answers Yes to every modal box the program opens and keeps its text.
+    Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
+        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+            Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
+            frm.DialogResult = DialogResult.Yes
+        Next
+    End Sub
+
+    Private Sub invoke(f As Form1, handler As String, sender As Object)
+        GetType(Form1).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {sender, EventArgs.Empty})
+    End Sub
+
+    ' EcuSim.exe next to the tests, else the one built in stubs/EcuSim/bin.
+    Private Function ecuSimExe(<CallerFilePath> Optional thisFile As String = "") As String
+        Dim here = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe")
+        If File.Exists(here) Then Return here
+        Dim bin = Path.Combine(Path.GetDirectoryName(thisFile), "..", "stubs", "EcuSim", "bin")
+        Return Directory.GetFiles(bin, "EcuSim.exe", SearchOption.AllDirectories).First()
+    End Function
+
+    ''' <summary>Starts EcuSim on free ports (the program's bus follows TALRATIX_CAN_PORT) and waits until it listens.</summary>
+    Private Function startEcuSim(regs As String) As Process
+        Dim udpProbe As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0)), tcpProbe As New TcpListener(IPAddress.Loopback, 0)
+        tcpProbe.Start()
+        Dim psi As New ProcessStartInfo("mono", """" & ecuSimExe() & """ """ & regs & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("TALRATIX_CAN_PORT") = CType(udpProbe.Client.LocalEndPoint, IPEndPoint).Port.ToString
+        psi.EnvironmentVariables("TALRATIX_WAC_PORT") = CType(tcpProbe.LocalEndpoint, IPEndPoint).Port.ToString
+        udpProbe.Close()
+        tcpProbe.Stop()
+        Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", psi.EnvironmentVariables("TALRATIX_CAN_PORT"))
+        Dim sim = Process.Start(psi)
+        Dim listening As New ManualResetEventSlim(False)
+        AddHandler sim.OutputDataReceived, Sub() listening.Set()
+        sim.BeginOutputReadLine()
+        Assert.True(listening.Wait(10000))
+        Return sim
+    End Function
+
+    <Fact>
+    Public Sub ConnectThroughPeak_ShowsTheEcuAndItsAlarm_ReconnectsAndLosesTheEcuWhenItStops()
+        Dim regs = Path.GetTempFileName()
+        Dim sim As Process = Nothing
+        UiThread.Run(Sub()
+                         Dim f = UiThread.MainForm()
+                         ' Alarm word: bit 15 (summary) and bit 14, the load check, whose register holds text 2.
+                         File.WriteAllLines(regs, {f.password_lv0.Address & "=0", f.password_lv1.Address & "=0", f.hw_version.Address & "=2",
+                                                   f.firwmare_H.Address & "=258", f.firwmare_L.Address & "=772", f.categoria_fw.Address & "=1",
+                                                   f.modello.Address & "=3", f.matricola_H.Address & "=1", f.matricola_L.Address & "=2",
+                                                   f.lefUID.Address & "=0", f.allarme_active.Address & "=" & &HC000, f.alarmMatrix(14).Address & "=2",
+                                                   f.allarme_active2.Address & "=0"})
+                         sim = startEcuSim(regs)
+                         answerer.Start()
+                         Try
+                             f.CANBusViaPEAKToolStripMenuItem.PerformClick()
+                             invoke(f, "ButtonRefreshPCAN_Click", f.ButtonRefreshPCAN)
+                             Assert.Equal("PCAN_USB 1 (51h)", f.ComboBoxPCANChannels.Text)
+                             invoke(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
+                             Assert.Equal(1, CAN_BUS.destCanNode)
+                             Assert.Contains(Language.VERSIONI_HW(2) & " ", f.LabelHWFwVersion.Text)
+                             Assert.Contains(": 1.2.3.4 ", f.LabelHWFwVersion.Text)
+                             Assert.EndsWith(": 65538", f.LabelMatricola.Text)
+                             Assert.Equal("BUS OK", CAN_BUS.getBusStatus())
+                             f.mng_alarm()
+                             Assert.Equal(Language.ALLARMI_LCHECK(2), f.LabelActiveAlarm.Text)
+
+                             invoke(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             Assert.False(Gestione_device.xConnected)
+                             invoke(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
+
+                             sim.Kill()
+                             sim.WaitForExit()
+                             f.mng_alarm()
+                             Assert.Contains(Language.mui.Get_String_From_Tag("TAG190", "Connessione persa"), shown)
+                             Assert.False(Gestione_device.xConnected)
+                         Finally
+                             answerer.Stop()
+                             If Gestione_device.xConnected Then f.stop_connection()
+                             If Not sim.HasExited Then sim.Kill()
+                             File.Delete(regs)
+                             Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", Nothing)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Requests_SkipOtherNodesAndRequesters_AndFailOnErrorStatusOrNoReply()
+        ' Node 3 on the bus: address 1 gets a reply from node 4, one for requester 9, then its own (333);
+        ' address 2 an error status; address 4 the raw value &HFFFF; any other address no reply.
+        Dim ecu As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+        Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", CType(ecu.Client.LocalEndPoint, IPEndPoint).Port.ToString)
+        Dim node As New Thread(Sub()
+                                   Try
+                                       Do
+                                           Dim ep As IPEndPoint = Nothing
+                                           Dim b = ecu.Receive(ep)
+                                           If b.Length < 13 Then Continue Do
+                                           Dim reply = Function(src As Byte, dst As Byte, st As Byte, v As Integer) New Byte() {0, 0, 7, 0, 8, b(5) Or &H80, src, dst, st, b(9), b(10), v >> 8, v And &HFF}
+                                           Dim frames As Byte()() = {}
+                                           Select Case b(9) * 256 + b(10)
+                                               Case 1 : frames = {reply(4, 0, 0, 111), reply(3, 9, 0, 222), reply(3, 0, 0, 333)}
+                                               Case 2 : frames = {reply(3, 0, 1, 0)}
+                                               Case 4 : frames = {reply(3, 0, 0, &HFFFF)}
+                                           End Select
+                                           For Each fr In frames : ecu.Send(fr, 13, ep) : Next
+                                       Loop
+                                   Catch ex As ObjectDisposedException
+                                   Catch ex As SocketException
+                                   End Try
+                               End Sub) With {.IsBackground = True}
+        node.Start()
+        UiThread.Run(Sub()
+                         UiThread.MainForm()
+                         Gestione_device.commMode = Gestione_device.COMM_CHANNEL.PEAK
+                         Gestione_device.currentChannel = &H51
+                         CAN_BUS.destCanNode = 3
+                         Assert.True(CAN_BUS.init_CAN(&H51, CAN_BUS.TPCANBaudrate.PCAN_BAUD_500K, True))
+                         Try
+                             Dim r = TALRATIX_CAN_COMM.TALRATIX_getVal(1, Nothing, 1000)
+                             Assert.False(r.Errore)
+                             Assert.Equal(333, r.Valore)
+                             Assert.True(TALRATIX_CAN_COMM.TALRATIX_getVal(2, Nothing, 1000).Errore)
+                             Assert.Equal(-1, TALRATIX_CAN_COMM.TALRATIX_getVal(4, New KeyValuePair(Of String, String)("0A", ""), 1000).Valore)
+                             Dim sw = Stopwatch.StartNew()
+                             Assert.True(TALRATIX_CAN_COMM.TALRATIX_getVal(5, Nothing, 300).Errore)
+                             Assert.InRange(sw.ElapsedMilliseconds, 300, 3000)
+                             ' A value that the type cannot hold is refused without asking the bus.
+                             Assert.True(TALRATIX_CAN_COMM.TALRATIX_setVal(1, 70000).Errore)
+                         Finally
+                             CAN_BUS.unInit_CAN()
+                             ecu.Close()
+                             Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", Nothing)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LocalFile_TakesThePlaceOfTheBus()
+        Dim luf = Path.GetTempFileName()
+        File.WriteAllLines(luf, {"9=4"})
+        TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = luf
+        Try
+            Assert.False(TALRATIX_CAN_COMM.TALRATIX_setVal(10, -5, New KeyValuePair(Of String, String)("0A", "")).Errore)
+            Assert.Equal({"9=4", "10=65531"}, File.ReadAllLines(luf))
+            Assert.Equal(-5, TALRATIX_CAN_COMM.TALRATIX_getVal(10, New KeyValuePair(Of String, String)("0A", "")).Valore)
+            Dim missing = TALRATIX_CAN_COMM.TALRATIX_getVal(11)
+            Assert.True(missing.Errore)
+            Assert.Equal(-1, missing.Valore)
+        Finally
+            TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = ""
+            File.Delete(luf)
+        End Try
+    End Sub
+End Class

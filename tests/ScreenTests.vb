@@ -1,0 +1,111 @@
+Imports System.Reflection
+Imports TALRATIX
+
+''' <summary>The remaining screens through Form1: the password box, a tab dragged out and back, and
+''' the two calculators of the Extra menu.</summary>
+Public Class ScreenTests
+    Implements IDisposable
+
+    Private ReadOnly shown As New List(Of String)
+    Private WithEvents answerer As New Timer With {.Interval = 100}
+    Private typed As String
+
+    ' Closes every modal box the program opens and keeps its text.
+    Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
+        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso Not TypeOf x Is PasswordInputBox).ToList()
+            Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
+            frm.DialogResult = DialogResult.OK
+        Next
+    End Sub
+
+    ' Types the password into the box that Form1 opens, and confirms it.
+    Private Sub typePassword(sender As Object, e As EventArgs)
+        Dim box = My.MyProject.Forms.PasswordInputBox
+        box.TextBoxInput.Text = typed
+        box.ButtonOK.PerformClick()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UiThread.Run(Sub()
+                         answerer.Dispose()
+                         RemoveHandler My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
+                         UiThread.MainForm().enableByPassword("", True)
+                     End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("<SERVICE_PASSWORD>", True)>
+    <InlineData("<MASTER_PASSWORD>", False)>
+    <InlineData("sbagliata", False)>
+    Public Sub PasswordBox_GrantsServiceOnly_OnTheServicePassword(password As String, granted As Boolean)
+        UiThread.Run(Sub()
+                         Dim f = UiThread.MainForm()
+                         typed = password
+                         AddHandler My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
+                         answerer.Start()
+                         f.InserisciPasswordToolStripMenuItem.PerformClick()
+                         Assert.Equal(granted, f.allowService)
+                         Assert.False(f.allowMaster)
+                         If granted Then
+                             Assert.Equal("Service", f.LabelAllowedRoba.Text)
+                             Assert.Empty(shown)
+                         Else
+                             Assert.Equal({"Password sconosciuta"}, shown)
+                         End If
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TabDraggedOut_ComesBackWhenItsWindowCloses()
+        UiThread.Run(Sub()
+                         Dim f = UiThread.MainForm()
+                         Dim page = f.TabControlMain.SelectedTab
+                         ' the drop: the mouse button is up, so the page flies off into its own window
+                         GetType(Control).GetMethod("OnQueryContinueDrag", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.TabControlMain, {New QueryContinueDragEventArgs(0, False, DragAction.Continue)})
+                         Dim win = page.FindForm()
+                         Assert.NotSame(f, win)
+                         Assert.DoesNotContain(page, f.TabControlMain.TabPages.Cast(Of TabPage))
+                         win.Close()
+                         Assert.Contains(page, f.TabControlMain.TabPages.Cast(Of TabPage))
+                         Assert.Same(f, page.FindForm())
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SpeedFactor_ComputedFromTheTypedRatioFactorAndDiameter()
+        UiThread.Run(Sub()
+                         Dim f = UiThread.MainForm()
+                         f.CalcoloSpeedFactorToolStripMenuItem.PerformClick()
+                         Dim sf = My.MyProject.Forms.SpeedFactor
+                         Try
+                             sf.RapportoPonte.Text = "41.64"
+                             sf.TextBoxMassePolari.Text = "2"
+                             sf.TextBoxDRuota.Text = "40"
+                             Assert.Equal("183.216", sf.TextBoxSpeedFactor.Text)
+                             Assert.Equal("183", sf.TextBoxCorreggiSpeedFactor.Text)
+                             sf.RapportoPonte.Text = "x"
+                             Assert.Equal("Dati errati", sf.TextBoxSpeedFactor.Text)
+                         Finally
+                             sf.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SteeringAngle_ComputedFromTheTypedWheelbaseAndTrack()
+        UiThread.Run(Sub()
+                         Dim f = UiThread.MainForm()
+                         f.ToolStripMenuItemCalcoloAngoloDiSterzo.PerformClick()
+                         Dim c = My.MyProject.Forms.CalcoloAngoloSterzo
+                         Try
+                             c.MetroTextBoxPasso.Text = "100"
+                             c.MetroTextBoxCarreggiata.Text = "50"
+                             Assert.Equal("75.96", c.LabelAngoloSterzataMax.Text)
+                             Assert.Equal("151.92", c.LabelAngoloSterzataMaxPer2.Text)
+                         Finally
+                             c.Close()
+                         End Try
+                     End Sub)
+    End Sub
+End Class

@@ -1,0 +1,158 @@
+Imports System.IO
+Imports TALRATIX
+
+Public Class SlotTests
+
+    ''' <summary>An encrypted slot as the program stores it: header line, then one line per section.</summary>
+    Private Shared Function slot(header As String, ParamArray sezioni As String()) As String
+        Return crp.EncryptData(header & vbCrLf & String.Join(vbCrLf, sezioni))
+    End Function
+
+    ''' <summary>Runs body on the main window as a master user over PEAK, with the offline file holding
+    ''' righe; rights, mode, connection and file are put back afterwards.</summary>
+    Private Shared Sub conForm(righe As String(), body As Action(Of Form1, String))
+        UiThread.Run(Sub()
+                         Dim f = UiThread.MainForm()
+                         Dim file = Path.GetTempFileName()
+                         Dim rights = {f.allowMaster, f.allowService, f.allowMasterVerbose}
+                         Dim mode = Gestione_device.commMode
+                         Try
+                             IO.File.WriteAllLines(file, righe)
+                             f.allowMaster = True : f.allowService = True : f.allowMasterVerbose = False
+                             Gestione_device.commMode = Gestione_device.COMM_CHANNEL.PEAK
+                             SlotUtils.saveSlots.Clear()
+                             SlotUtils.writeSlotsToDB()
+                             body(f, file)
+                         Finally
+                             f.stopTimer()
+                             TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = ""
+                             Gestione_device.xConnected = False
+                             Gestione_device.commMode = mode
+                             f.allowMaster = rights(0) : f.allowService = rights(1) : f.allowMasterVerbose = rights(2)
+                             IO.File.Delete(file)
+                         End Try
+                     End Sub)
+    End Sub
+
+    Private Shared Function items(lb As ListBox) As String()
+        Return lb.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray
+    End Function
+
+    <Fact>
+    Public Sub ImportedSlotIsListedPickedAndChosenByLefUid()
+        conForm({}, Sub(f, file)
+                        Dim raw = slot("Prova|321|0", "Motore$0100|Temp|text|10|0||C||0||2|#$0200|Soglia|text|1|0||||0||2|#$global")
+                        ' what importaSalvataggio does with the file's text
+                        Assert.True(f.checkSlotDuplicate(raw))
+                        Assert.True(f.__caricaSalvataggioMacchina(raw, True))
+                        SlotUtils.saveSlots.Add(raw)
+                        SlotUtils.saveSlots.Add(slot("Seriale|77|1", "Porta$0100|X|text|1|0|||||||#$$global"))
+                        SlotUtils.writeSlotsToDB()
+                        f.loadSalvataggi()
+
+                        Dim menu = f.SlotDiMemoriaToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem).ToList
+                        Dim prova = menu.Single(Function(m) m.Text = "Prova")
+                        Assert.True(prova.Enabled)
+                        Assert.False(menu.Single(Function(m) m.Text = "Seriale").Enabled)
+
+                        f.ListBoxVarSection.Items.Clear()
+                        prova.PerformClick()
+                        Assert.True(prova.Checked)
+                        Assert.Equal({"Motore"}, items(f.ListBoxVarSection))
+                        Assert.Equal({"Motore"}, items(f.ListBoxParSection))
+
+                        prova.Checked = False
+                        f.ListBoxVarSection.Items.Clear()
+                        Assert.True(f.autoSelectLEF(321))
+                        Assert.True(prova.Checked)
+                        Assert.Equal({"Motore"}, items(f.ListBoxVarSection))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SectionsFollowAccessLevelAndModelAssociation()
+        conForm({"4=1"}, Sub(f, file)
+                             Dim raw = slot("Filtro|5|0",
+                                            "Base$0100|A|text|1|0|||||||#$$global$t1:" & Language.MODELLI(1),
+                                            "Fabbrica$0101|B|text|1|2|||||||#$$global",
+                                            "Modello$0102|C|text|1|0|||||||#$$t1")
+                             ' master, not connected: no model, so the tagged section is left out
+                             Assert.True(f.__caricaSalvataggioMacchina(raw, True))
+                             Assert.Equal({"Base"}, items(f.ListBoxVarSection))
+
+                             f.allowMasterVerbose = True
+                             f.__caricaSalvataggioMacchina(raw, True)
+                             Assert.Equal({"Base", "Fabbrica"}, items(f.ListBoxVarSection))
+                             f.allowMasterVerbose = False
+
+                             ' connected to an ECU whose model (register 4) is the associated one
+                             TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
+                             Gestione_device.xConnected = True
+                             f.__caricaSalvataggioMacchina(raw, True)
+                             Assert.Equal({"Base", "Modello"}, items(f.ListBoxVarSection))
+
+                             IO.File.WriteAllLines(file, {"4=2"})
+                             f.__caricaSalvataggioMacchina(raw, True)
+                             Assert.Equal({"Base"}, items(f.ListBoxVarSection))
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PickedSectionIsPolledAndCommandButtonWrites()
+        conForm({"256=1234"}, Sub(f, file)
+                                  SlotUtils.saveSlots.Add(slot("Poll|9|0", "Motore$0100|Temp|text|10|0||C||0||2|#0000|Cmd|button||0|0x0100=5&0x0100=7||||||#$$global"))
+                                  SlotUtils.writeSlotsToDB()
+                                  f.loadSalvataggi()
+                                  f.SlotDiMemoriaToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(m) m.Text = "Poll").PerformClick()
+                                  If Not f.TabControlMain.TabPages.Contains(f.TabPage1) Then f.TabControlMain.TabPages.Add(f.TabPage1)
+                                  f.TabControlMain.SelectedTab = f.TabPage1
+                                  f.ListBoxVarSection.SelectedIndex = 0
+
+                                  Dim box = f.FlowLayoutPanelVariabili.Controls.OfType(Of GroupBox).Single()
+                                  Dim valore As Control = FunzioniVarie.findControl(box, "_value", True)
+                                  Assert.StartsWith("Temp [C]", box.Text)
+                                  TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
+                                  Gestione_device.xConnected = True
+                                  f.readNetVariables()
+                                  Assert.Equal((123.4D).ToString, valore.Text)
+
+                                  ' a value changed in the file shows at the next poll
+                                  IO.File.WriteAllLines(file, {"256=1240"})
+                                  f.readNetVariables()
+                                  Assert.Equal((124.0D).ToString, valore.Text)
+
+                                  ' the command button writes its tokens in order; the last one stays
+                                  Dim cmd = f.FlowLayoutPanelVariabili.Controls.OfType(Of Button).Single(Function(b) b.Text = "Cmd")
+                                  f.manageButtonClick(cmd, EventArgs.Empty)
+                                  f.readNetVariables()
+                                  Assert.Equal((0.7D).ToString, valore.Text)
+                              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CurvesSpanConsecutiveAddressesAndFailedReadsGiveMinusOne()
+        conForm({"768=1", "769=2", "770=30", "771=40", "772=3", "773=50"},
+                Sub(f, file)
+                    TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
+                    Assert.Equal("1&2~30&40", f.readValue(768, "curve", "2", Nothing))
+                    Assert.Equal("1~2-30~40-3~50", f.readValue(768, "curve", "1&1&1", Nothing))
+                    Assert.Equal("-1", f.readValue(772, "curve", "2", Nothing))
+                    Assert.Equal("-1", f.readValue(900, "text", "", Nothing))
+
+                    Assert.True(f.writeValue(768, "5&6~70&80", "curve", Nothing))
+                    Assert.Equal("5&6~70&80", f.readValue(768, "curve", "2", Nothing))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MultiplierTextGivesDivisorAndDecimals()
+        Dim m = Form1.getMultiplier("10")
+        Assert.Equal({10D, 1D}, {m.ch, CDec(m.precisione)})
+        m = Form1.getMultiplier("0,1")
+        Assert.Equal({0.1D, 0D}, {m.ch, CDec(m.precisione)})
+        m = Form1.getMultiplier("0.25")
+        Assert.Equal({0.25D, 0D}, {m.ch, CDec(m.precisione)})
+        m = Form1.getMultiplier("")
+        Assert.Equal({1D, -1D}, {m.ch, CDec(m.precisione)})
+    End Sub
+End Class

@@ -1,0 +1,88 @@
+Imports System.Net
+
+''' <summary>The update check through updater.doUpdateDownloadTask, against an HttpListener on 127.0.0.1
+''' laid out as the update server (version.txt, changelog.txt).</summary>
+Public Class UpdaterTests
+    Implements IDisposable
+
+    Private ReadOnly server As New HttpListener()
+    Private ReadOnly files As New Dictionary(Of String, String)
+    Private ReadOnly runningVersion As String = versioneSoftware
+    Private shownChangelog As String = Nothing
+    ' the instance that updater shows
+    Private ReadOnly viewer As ChangeLogViewer = Global.TALRATIX.My.MyProject.Forms.ChangeLogViewer
+
+    Public Sub New()
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
+        probe.Stop()
+        server.Prefixes.Add(url)
+        server.Start()
+        Dim t As New Threading.Thread(AddressOf serve) With {.IsBackground = True}
+        t.Start()
+        Global.TALRATIX.My.MySettings.Default("UpdateServerUrl") = url
+        Form1.io = Form1.getInstance()
+        AddHandler viewer.Shown, AddressOf viewerShown
+    End Sub
+
+    Private Sub serve()
+        Try
+            Do
+                Dim ctx = server.GetContext()
+                Dim name = ctx.Request.Url.AbsolutePath.TrimStart("/"c)
+                If files.ContainsKey(name) Then
+                    Dim b = Text.Encoding.UTF8.GetBytes(files(name))
+                    ctx.Response.OutputStream.Write(b, 0, b.Length)
+                Else
+                    ctx.Response.StatusCode = 404
+                End If
+                ctx.Response.Close()
+            Loop
+        Catch ex As Exception
+            ' the listener was stopped
+        End Try
+    End Sub
+
+    Private Sub viewerShown(sender As Object, e As EventArgs)
+        shownChangelog = viewer.RichTextBox1.Text
+        viewer.DialogResult = DialogResult.Cancel
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler viewer.Shown, AddressOf viewerShown
+        versioneSoftware = runningVersion
+        server.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewerVersion_ShowsTheChangesAboveTheRunningVersion()
+        versioneSoftware = "1.0.0.9"
+        files("version.txt") = "1.0.0.10" & vbCrLf
+        files("changelog.txt") = "1.0.0.10 -->" & vbCrLf & "- ten" & vbCrLf & "1.0.0.9 -->" & vbCrLf & "- nine" & vbCrLf
+        updater.doUpdateDownloadTask(False, False)
+        Assert.NotNull(shownChangelog)
+        Assert.Contains("- ten", shownChangelog)
+        Assert.DoesNotContain("- nine", shownChangelog)
+        Assert.True(Form1.getInstance().CercaAggiornamentiToolStripMenuItem.Enabled)
+    End Sub
+
+    <Theory>
+    <InlineData("1.0.0.9")>
+    <InlineData("1.0.0.8")>
+    Public Sub SameOrOlderVersion_NoChangelog(serverVersion As String)
+        versioneSoftware = "1.0.0.9"
+        files("version.txt") = serverVersion
+        files("changelog.txt") = serverVersion & " -->" & vbCrLf & "- x"
+        updater.doUpdateDownloadTask(False, False)
+        Assert.Null(shownChangelog)
+    End Sub
+
+    <Fact>
+    Public Sub ServerDown_QuietCheckStaysQuietAndEnablesTheMenu()
+        server.Stop()
+        updater.doUpdateDownloadTask(False, False)
+        Assert.Null(shownChangelog)
+        Assert.True(Form1.getInstance().CercaAggiornamentiToolStripMenuItem.Enabled)
+    End Sub
+End Class
