@@ -532,6 +532,10 @@ Partial Public Class Form1
                     rowTextbox.ReadOnly = type = "readonly" And Not editEnabled
 
                 End If
+                ' Mono's grid inserts a cell set through Item instead of replacing it: the old cell, now after it, goes.
+                With DataGridViewPar.Rows(DataGridViewPar.Rows.Count - 1).Cells
+                    If .Count > DataGridViewPar.ColumnCount Then .Remove(.Item(ColumnValue.Index + 1))
+                End With
 
             Else
 

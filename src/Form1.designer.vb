@@ -582,7 +582,6 @@ Partial Class Form1
         Me.MetroGridLogbook.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.MetroGridLogbook.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.MetroGridLogbook.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.MetroGridLogbook.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.MetroGridLogbook.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
@@ -597,6 +596,7 @@ Partial Class Form1
         Me.MetroGridLogbook.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.MetroGridLogbook.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.MetroGridLogbook.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnLBOre, Me.ColumnLBMinuti, Me.ColumnLBGruppo, Me.ColumnLBAllarme, Me.ColumnLBConteggio, Me.ColumnLbPercBatt})
+        Me.MetroGridLogbook.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle9.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle9.Font = New System.Drawing.Font("Segoe UI", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
@@ -737,7 +737,6 @@ Partial Class Form1
         Me.DataGridViewPar.AllowUserToAddRows = False
         Me.DataGridViewPar.AllowUserToDeleteRows = False
         Me.DataGridViewPar.AllowUserToResizeRows = False
-        Me.DataGridViewPar.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewPar.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.DataGridViewPar.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DataGridViewPar.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
@@ -752,6 +751,7 @@ Partial Class Form1
         Me.DataGridViewPar.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.DataGridViewPar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewPar.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnAddr, Me.ColumnDescription, Me.ColumnGetVal, Me.ColumnSetVal, Me.ColumnValue, Me.ColumnUM, Me.ColumnNotes, Me.ColumnMultiplier, Me.ColumnHidden, Me.ColumnHelp, Me.ColumnTypeExtra, Me.ColumnType, Me.ColumnOffset, Me.ColumnVarType})
+        Me.DataGridViewPar.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle10.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle10.Font = New System.Drawing.Font("Segoe UI", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)

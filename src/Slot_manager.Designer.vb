@@ -442,10 +442,10 @@ Partial Class Slot_manager
         '
         'DataGridViewVar
         '
-        Me.DataGridViewVar.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewVar.BackgroundColor = System.Drawing.Color.WhiteSmoke
         Me.DataGridViewVar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewVar.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.Column2, Me.Column1, Me.Column5, Me.ColumnOffset, Me.Notes, Me.DataGridViewComboBoxColumnType})
+        Me.DataGridViewVar.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewVar.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewVar.Location = New System.Drawing.Point(3, 16)
         Me.DataGridViewVar.Name = "DataGridViewVar"

@@ -3,7 +3,7 @@
 ' frames over UDP on 127.0.0.1 to the device stand-in stubs/EcuSim (port: env TALRATIX_CAN_PORT, default
 ' 47000). One datagram = one CAN frame = 13 bytes: ID (4 bytes, big-endian), DLC (1 byte), 8 data bytes.
 ' Initialize binds a UDP socket on 127.0.0.1:0 and sends a 0-length datagram so EcuSim registers it.
-' The only channel offered is PCAN_USBBUS1. When nothing answers on the port the bus reports no
+' The only channel offered is PCAN_USBBUS1 (occupied while this program has it open). When nothing answers on the port the bus reports no
 ' acknowledge (PCAN_ERROR_BUSHEAVY) until a frame arrives again.
 Imports System.Net
 Imports System.Net.Sockets
@@ -44,12 +44,20 @@ Namespace Peak.Can.Basic
     Public Enum TPCANParameter As Byte
         PCAN_API_VERSION = 5
         PCAN_CHANNEL_CONDITION = 13
-        PCAN_ATTACHED_CHANNELS_COUNT = 42
+    End Enum
+
+    Public Enum TPCANDevice As Byte
+        PCAN_NONE = 0
+        PCAN_USB = 5
+    End Enum
+
+    Public Enum TPCANMode As Byte
+        PCAN_MODE_STANDARD = 0
+        PCAN_MODE_EXTENDED = 2
     End Enum
 
     Public Enum TPCANMessageType As Byte
         PCAN_MESSAGE_STANDARD = &H0
-        PCAN_MESSAGE_RTR = &H1
         PCAN_MESSAGE_EXTENDED = &H2
     End Enum
 
@@ -88,6 +96,7 @@ Namespace Peak.Can.Basic
             Public Sock As UdpClient
             Public Clock As Stopwatch = Stopwatch.StartNew()
             Public NoAck As Boolean
+            Public FiltroDa, FiltroA As UInt32?
         End Class
 
         Private Shared ReadOnly canali As New Dictionary(Of TPCANHandle, Canale)
@@ -165,19 +174,22 @@ Namespace Peak.Can.Basic
             SyncLock lck
                 If Not canali.ContainsKey(Channel) Then Return TPCANStatus.PCAN_ERROR_INITIALIZE
                 Dim c = canali(Channel)
-                Dim b As Byte()
-                Try
-                    If Not c.Sock.Client.Poll(0, SelectMode.SelectRead) Then Return TPCANStatus.PCAN_ERROR_QRCVEMPTY
-                    Dim ep As IPEndPoint = Nothing
-                    b = c.Sock.Receive(ep)
-                Catch ex As SocketException
-                    ' ICMP "port unreachable": no device on the bus acknowledges.
-                    c.NoAck = True
-                    Return TPCANStatus.PCAN_ERROR_QRCVEMPTY
-                End Try
-                If b.Length < 13 Then Return TPCANStatus.PCAN_ERROR_QRCVEMPTY
-                c.NoAck = False
-                MessageBuffer.ID = (CUInt(b(0)) << 24) Or (CUInt(b(1)) << 16) Or (CUInt(b(2)) << 8) Or b(3)
+                Dim b As Byte(), id As UInt32
+                Do
+                    Try
+                        If Not c.Sock.Client.Poll(0, SelectMode.SelectRead) Then Return TPCANStatus.PCAN_ERROR_QRCVEMPTY
+                        Dim ep As IPEndPoint = Nothing
+                        b = c.Sock.Receive(ep)
+                    Catch ex As SocketException
+                        ' ICMP "port unreachable": no device on the bus acknowledges.
+                        c.NoAck = True
+                        Return TPCANStatus.PCAN_ERROR_QRCVEMPTY
+                    End Try
+                    If b.Length < 13 Then Continue Do
+                    c.NoAck = False
+                    id = (CUInt(b(0)) << 24) Or (CUInt(b(1)) << 16) Or (CUInt(b(2)) << 8) Or b(3)
+                Loop While c.FiltroDa.HasValue AndAlso (id < c.FiltroDa OrElse id > c.FiltroA)
+                MessageBuffer.ID = id
                 MessageBuffer.MSGTYPE = If(MessageBuffer.ID > &H7FF, TPCANMessageType.PCAN_MESSAGE_EXTENDED, TPCANMessageType.PCAN_MESSAGE_STANDARD)
                 MessageBuffer.LEN = Math.Min(b(4), CByte(8))
                 MessageBuffer.DATA = New Byte(7) {}
@@ -211,6 +223,17 @@ Namespace Peak.Can.Basic
             End SyncLock
         End Function
 
+        ' A fresh channel admits every ID: the first call admits only FromID..ToID, later calls widen the range.
+        Public Shared Function FilterMessages(Channel As TPCANHandle, FromID As UInt32, ToID As UInt32, Mode As TPCANMode) As TPCANStatus
+            SyncLock lck
+                If Not canali.ContainsKey(Channel) Then Return TPCANStatus.PCAN_ERROR_INITIALIZE
+                Dim c = canali(Channel)
+                c.FiltroDa = If(c.FiltroDa.HasValue, Math.Min(c.FiltroDa.Value, FromID), FromID)
+                c.FiltroA = If(c.FiltroA.HasValue, Math.Max(c.FiltroA.Value, ToID), ToID)
+                Return TPCANStatus.PCAN_ERROR_OK
+            End SyncLock
+        End Function
+
         Public Shared Function GetValue(Channel As TPCANHandle, Parameter As TPCANParameter, StringBuffer As StringBuilder, BufferLength As UInt32) As TPCANStatus
             If Parameter <> TPCANParameter.PCAN_API_VERSION Then Return TPCANStatus.PCAN_ERROR_ILLPARAMTYPE
             StringBuffer.Clear()
@@ -221,9 +244,8 @@ Namespace Peak.Can.Basic
         Public Shared Function GetValue(Channel As TPCANHandle, Parameter As TPCANParameter, ByRef NumericBuffer As UInt32, BufferLength As UInt32) As TPCANStatus
             Select Case Parameter
                 Case TPCANParameter.PCAN_CHANNEL_CONDITION
-                    NumericBuffer = If(Channel = PCAN_USBBUS1, PCAN_CHANNEL_AVAILABLE, PCAN_CHANNEL_UNAVAILABLE)
-                Case TPCANParameter.PCAN_ATTACHED_CHANNELS_COUNT
-                    NumericBuffer = 1
+                    NumericBuffer = If(Channel <> PCAN_USBBUS1, PCAN_CHANNEL_UNAVAILABLE,
+                                       If(canali.ContainsKey(Channel), PCAN_CHANNEL_OCCUPIED, PCAN_CHANNEL_AVAILABLE))
                 Case Else
                     Return TPCANStatus.PCAN_ERROR_ILLPARAMTYPE
             End Select

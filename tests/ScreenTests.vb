@@ -21,7 +21,7 @@ Public Class ScreenTests
 
     ' Types the password into the box that Form1 opens, and confirms it.
     Private Sub typePassword(sender As Object, e As EventArgs)
-        Dim box = My.MyProject.Forms.PasswordInputBox
+        Dim box = Global.TALRATIX.My.MyProject.Forms.PasswordInputBox
         box.TextBoxInput.Text = typed
         box.ButtonOK.PerformClick()
     End Sub
@@ -29,7 +29,7 @@ Public Class ScreenTests
     Public Sub Dispose() Implements IDisposable.Dispose
         UiThread.Run(Sub()
                          answerer.Dispose()
-                         RemoveHandler My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
+                         RemoveHandler Global.TALRATIX.My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
                          UiThread.MainForm().enableByPassword("", True)
                      End Sub)
     End Sub
@@ -42,7 +42,7 @@ Public Class ScreenTests
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
                          typed = password
-                         AddHandler My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
+                         AddHandler Global.TALRATIX.My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
                          answerer.Start()
                          f.InserisciPasswordToolStripMenuItem.PerformClick()
                          Assert.Equal(granted, f.allowService)
@@ -77,7 +77,7 @@ Public Class ScreenTests
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
                          f.CalcoloSpeedFactorToolStripMenuItem.PerformClick()
-                         Dim sf = My.MyProject.Forms.SpeedFactor
+                         Dim sf = Global.TALRATIX.My.MyProject.Forms.SpeedFactor
                          Try
                              sf.RapportoPonte.Text = "41.64"
                              sf.TextBoxMassePolari.Text = "2"
@@ -97,7 +97,7 @@ Public Class ScreenTests
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
                          f.ToolStripMenuItemCalcoloAngoloDiSterzo.PerformClick()
-                         Dim c = My.MyProject.Forms.CalcoloAngoloSterzo
+                         Dim c = Global.TALRATIX.My.MyProject.Forms.CalcoloAngoloSterzo
                          Try
                              c.MetroTextBoxPasso.Text = "100"
                              c.MetroTextBoxCarreggiata.Text = "50"

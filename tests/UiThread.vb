@@ -41,7 +41,7 @@ Public Module UiThread
 
     ''' <summary>The main window as MyApplication creates it, loaded once.</summary>
     Public Function MainForm() As TALRATIX.Form1
-        Dim f = TALRATIX.My.MyProject.Forms.Form1
+        Dim f = TALRATIX.Form1.getInstance()
         If Not f.Visible Then f.Show()
         Return f
     End Function

@@ -8,21 +8,22 @@ Imports TALRATIX
 Public Class WacTests
     Implements IDisposable
 
+    Private ReadOnly cfg As Global.TALRATIX.My.MySettings = Global.TALRATIX.My.MySettings.Default
     Private ReadOnly savedHistory As New Specialized.StringCollection
     Private ReadOnly shown As New List(Of String)
     Private WithEvents answerer As New Timer With {.Interval = 100}
 
     Public Sub New()
-        If My.MySettings.Default.WACIPHistory IsNot Nothing Then
-            For Each s In My.MySettings.Default.WACIPHistory : savedHistory.Add(s) : Next
+        If cfg.WACIPHistory IsNot Nothing Then
+            For Each s In cfg.WACIPHistory : savedHistory.Add(s) : Next
         End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         UiThread.Run(Sub()
                          answerer.Dispose()
-                         My.MySettings.Default.WACIPHistory = savedHistory
-                         My.MySettings.Default.Save()
+                         cfg.WACIPHistory = savedHistory
+                         cfg.Save()
                      End Sub)
     End Sub
 
@@ -90,7 +91,7 @@ Public Class WacTests
     Public Sub History_KeepsFiveNewestFirst_AndABadAddressIsRefused()
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
-                         My.MySettings.Default.WACIPHistory.Clear()
+                         cfg.WACIPHistory.Clear()
                          For i = 1 To 6
                              f.pushWACIPHistory("10.0.0." & i)
                          Next
@@ -107,8 +108,8 @@ Public Class WacTests
                              f.CANBusViaPEAKToolStripMenuItem.PerformClick()
                          End Try
                          Assert.Equal({Language.mui.Get_String_From_Tag("TAG273", "Quello inserito non è un indirizzo IP valido!")}, shown)
-                         Assert.Equal(5, My.MySettings.Default.WACIPHistory.Count)
-                         Assert.False(My.MySettings.Default.WACIPHistory.Contains("999.1.1.1"))
+                         Assert.Equal(5, cfg.WACIPHistory.Count)
+                         Assert.False(cfg.WACIPHistory.Contains("999.1.1.1"))
                          Assert.False(Gestione_device.xConnected)
                      End Sub)
     End Sub
