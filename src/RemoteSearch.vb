@@ -117,7 +117,7 @@ Public Class RemoteSearch
 
         End Try
     End Sub
-    Private Sub DGWSocket_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGWSocket.CellContentDoubleClick
+    Private Sub DGWSocket_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGWSocket.CellDoubleClick
         Try
 
             ' The header row reports index -1.

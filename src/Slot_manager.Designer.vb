@@ -467,7 +467,6 @@ Partial Class Slot_manager
         '
         'DataGridViewPar
         '
-        Me.DataGridViewPar.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewPar.BackgroundColor = System.Drawing.Color.WhiteSmoke
         Me.DataGridViewPar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewPar.Dock = System.Windows.Forms.DockStyle.Fill

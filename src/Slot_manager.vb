@@ -13,7 +13,8 @@ Public Class Slot_manager
             ' Clears and persists at once; the reload then empties every list.
             SlotUtils.saveSlots.Clear()
             SlotUtils.writeSlotsToDB()
-            ButtonLoadData.PerformClick()
+            ' Called directly: PerformClick does nothing while ButtonLoadData's tab is hidden.
+            ButtonLoadData_Click(sender, e)
         End If
     End Sub
 
@@ -673,7 +674,8 @@ Public Class Slot_manager
         If (intestazione.Length >= 2) Then
             type = intestazione(1)
         End If
-        SlotUtils.saveSlots(ListBoxSlots.SelectedIndex) = newval & "|" & type
+        ' The LEF type (third header field) is kept too.
+        SlotUtils.saveSlots(ListBoxSlots.SelectedIndex) = newval & "|" & type & If(intestazione.Length > 2, "|" & intestazione(2), "")
         For i As Integer = 1 To lines.Length - 1
             Dim line As String = lines(i)
             SlotUtils.saveSlots(ListBoxSlots.SelectedIndex) = SlotUtils.saveSlots(ListBoxSlots.SelectedIndex) & FunzioniVarie.newLineChar(SlotUtils.saveSlots(ListBoxSlots.SelectedIndex)) & line
@@ -832,6 +834,8 @@ Public Class Slot_manager
         For Each column As DataGridViewColumn In DataGridViewVar.Columns
             DataGridViewPar.Columns.Add(column.Clone)
         Next
+        ' Sized by content only once the columns are in: Mono's grid fails sizing a column added after.
+        DataGridViewPar.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
         LabelTimerInterval.Text = Form1.io.Timer.Interval
         Try
             ' Any decrypt failure leaves the note empty.

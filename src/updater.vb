@@ -33,7 +33,7 @@ Module updater
                 Try
                     scaricaFile(UPD_SUPPORT_FILE, Form1.SupportLocalDir)
                 Catch ex As Exception
-                    AggiornaLog(ex)
+                    logMuto(ex)
                 End Try
                 ' Both arguments Nothing: starts what was downloaded, or reports that the download failed.
                 main.TeamViewerToolStripMenuItem_Click(Nothing, Nothing)
@@ -51,13 +51,21 @@ Module updater
                 MetroFramework.MetroMessageBox.Show(main, mui.Get_String_From_Tag("TAG53", "Il software è aggiornato all'ultima versione disponibile"))
             End If
         Catch ex As Exception
-            AggiornaLog(ex)
+            logMuto(ex)
             If showResult Then MetroFramework.MetroMessageBox.Show(main, mui.Get_String_From_Tag("TAG54", "Verifica o download degli aggiornamenti non riuscito"))
         Finally
             WaitPanel.disposeWait(False, False)
             main.Enabled = True
             main.CercaAggiornamentiToolStripMenuItem.Enabled = True
         End Try
+    End Sub
+
+    ''' <summary>Writes ex to the log file only: the callers tell the user themselves, or stay quiet.</summary>
+    Private Sub logMuto(ex As Exception)
+        Dim eco As Boolean = ECHOLOG
+        ECHOLOG = False
+        AggiornaLog(ex)
+        ECHOLOG = eco
     End Sub
 
     Private Function apriRisposta(nome As String) As Net.WebResponse

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Net
 Imports System.Reflection
+Imports System.Runtime.CompilerServices
 Imports TALRATIX
 
 ''' <summary>AT-command devices in "COM virtuale su PEAK": Form1's connect and readInfo against EcuSim's AT
@@ -22,13 +23,20 @@ Public Class AtTests
         Next
     End Sub
 
+    ' EcuSim.exe next to the tests, else the one built in stubs/EcuSim/bin.
+    Private Function ecuSimExe(<CallerFilePath> Optional thisFile As String = "") As String
+        Dim here = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe")
+        If File.Exists(here) Then Return here
+        Return Directory.GetFiles(Path.Combine(Path.GetDirectoryName(thisFile), "..", "stubs", "EcuSim", "bin"), "EcuSim.exe", SearchOption.AllDirectories).First()
+    End Function
+
     Private Sub startSim(ParamArray righe As String())
         File.WriteAllLines(regs, righe)
         Dim probe As New Sockets.UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
         Dim port = CType(probe.Client.LocalEndPoint, IPEndPoint).Port.ToString
         probe.Close()
         Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", port)
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe") & """ """ & regs & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim psi As New ProcessStartInfo("mono", """" & ecuSimExe() & """ """ & regs & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         psi.EnvironmentVariables("TALRATIX_CAN_PORT") = port
         psi.EnvironmentVariables("TALRATIX_WAC_PORT") = "0"
         Dim listening As New Threading.ManualResetEventSlim(False)

@@ -7,6 +7,7 @@ Public Class UpdaterTests
 
     Private ReadOnly server As New HttpListener()
     Private ReadOnly files As New Dictionary(Of String, String)
+    Private ReadOnly requested As New List(Of String)
     Private ReadOnly runningVersion As String = versioneSoftware
     Private shownChangelog As String = Nothing
     ' the instance that updater shows
@@ -31,6 +32,7 @@ Public Class UpdaterTests
             Do
                 Dim ctx = server.GetContext()
                 Dim name = ctx.Request.Url.AbsolutePath.TrimStart("/"c)
+                requested.Add(name)
                 If files.ContainsKey(name) Then
                     Dim b = Text.Encoding.UTF8.GetBytes(files(name))
                     ctx.Response.OutputStream.Write(b, 0, b.Length)
@@ -75,6 +77,7 @@ Public Class UpdaterTests
         files("version.txt") = serverVersion
         files("changelog.txt") = serverVersion & " -->" & vbCrLf & "- x"
         updater.doUpdateDownloadTask(False, False)
+        Assert.Equal({"version.txt"}, requested)
         Assert.Null(shownChangelog)
     End Sub
 

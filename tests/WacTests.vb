@@ -56,14 +56,16 @@ Public Class WacTests
                          Dim f = UiThread.MainForm()
                          Dim info = {f.password_lv0, f.password_lv1, f.hw_version, f.firwmare_H, f.firwmare_L, f.categoria_fw,
                                      f.modello, f.matricola_H, f.matricola_L, f.lefUID, f.allarme_active, f.allarme_active2}
-                         File.WriteAllLines(regs, info.Select(Function(v) v.Address & "=" & If(v Is f.matricola_L, 4321, 0)))
+                         File.WriteAllLines(regs, info.Select(Function(v) v.Address & "=" & If(v Is f.matricola_L, 4321, 0)).Concat({"100=7"}))
                          psi.Arguments = """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe") & """ """ & regs & """"
                          Dim listening As New Threading.ManualResetEventSlim(False)
                          sim = Process.Start(psi)
                          AddHandler sim.OutputDataReceived, Sub() listening.Set()
                          sim.BeginOutputReadLine()
+                         Dim master = f.allowMaster
                          Try
                              Assert.True(listening.Wait(10000))
+                             f.allowMaster = True
                              f.WiFiViaWACToolStripMenuItem.PerformClick()
                              answerer.Start()
                              f.ComboBoxWACIP.Text = "127.0.0.1"
@@ -71,6 +73,17 @@ Public Class WacTests
                              Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
                              Assert.Equal("127.0.0.1", f.ComboBoxWACIP.Items(0))
                              Assert.EndsWith(": 4321", f.LabelMatricola.Text)
+                             ' a parameter (address &H64) read, edited and applied through the gateway, then read back
+                             Assert.True(f.__caricaSalvataggio("Param$$64|P|text|1|0||||0||2$global", f.ListBoxParSection))
+                             Dim cell = f.DataGridViewPar.Rows(0).Cells(f.ColumnValue.Index)
+                             f.readPar(f.DataGridViewPar.Rows(0))
+                             Assert.Equal(7D, CDec(cell.Value))
+                             f.DataGridViewPar.CurrentCell = cell
+                             cell.Value = "9"
+                             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ButtonApply, {EventArgs.Empty})
+                             cell.Value = "?"
+                             f.readPar(f.DataGridViewPar.Rows(0))
+                             Assert.Equal(9D, CDec(cell.Value))
 
                              sim.Kill()
                              sim.WaitForExit()
@@ -79,6 +92,8 @@ Public Class WacTests
                              Assert.False(Gestione_device.xConnected)
                          Finally
                              answerer.Stop()
+                             f.allowMaster = master
+                             If Gestione_device.xConnected Then f.stop_connection()
                              If Not sim.HasExited Then sim.Kill()
                              File.Delete(regs)
                              Environment.SetEnvironmentVariable("TALRATIX_WAC_PORT", Nothing)
