@@ -376,9 +376,9 @@ Partial Public Class Form1
 
 
         'istanzio il pannello con 13 LED vuoti
-        ReDim alarmMatrix(14)
-        ' Entries 0–12 are placeholder variables with empty names. Only entries 13 and 14
-        ' point to the variables created above.
+        ReDim alarmMatrix(16)
+        ' Entries 0–12, 15 and 16 (bits 15 and 14 of the second alarm word, see mng_alarm) are placeholder
+        ' variables with empty names. Only entries 13 and 14 point to the variables created above.
         alarmMatrix(0) = New NetVariable(0, "", 0, Nothing, "", "", "", "0", New KeyValuePair(Of String, String))
         alarmMatrix(1) = New NetVariable(0, "", 0, Nothing, "", "", "", "0", New KeyValuePair(Of String, String))
         alarmMatrix(2) = New NetVariable(0, "", 0, Nothing, "", "", "", "0", New KeyValuePair(Of String, String))
@@ -394,6 +394,8 @@ Partial Public Class Form1
         alarmMatrix(12) = New NetVariable(0, "", 0, Nothing, "", "", "", "0", New KeyValuePair(Of String, String))
         alarmMatrix(13) = sensoristica 'e faccio il redirect al nuovo pannello luminoso 
         alarmMatrix(14) = alarmLCheck 'e faccio il redirect al nuovo pannello luminoso 
+        alarmMatrix(15) = New NetVariable(0, "", 0, Nothing, "", "", "", "0", New KeyValuePair(Of String, String))
+        alarmMatrix(16) = New NetVariable(0, "", 0, Nothing, "", "", "", "0", New KeyValuePair(Of String, String))
 
     End Sub
 

@@ -1,15 +1,14 @@
 Imports System.Net.Sockets
 Imports TALRATIX.Peak.Can.Basic
 
-''' <summary>
-''' CAN frames through the WiFi CAN gateway (WAC) over TCP.
-''' The PC connects to the typed address on port TALRATIX_WAC_PORT (default 47001).
-''' Framing, the same both ways: each CAN frame is 13 bytes,
-'''   [0..3] ID (big-endian), [4] DLC, [5..12] data (zero padded to 8 bytes).
-''' Heartbeat from the PC (TimerWAC, each tick while connected): a frame with ID &amp;HFFFFFFFF and
-''' DLC 0, which the gateway discards; it keeps the link alive.
-''' Discovery is the gateway's own UDP datagram to port 55555, read by RemoteSearch.
-''' </summary>
+' CAN frames through the WiFi CAN gateway (WAC) over TCP, to the typed address on port TALRATIX_WAC_PORT
+' (default 47001). Framing, the same both ways: each CAN frame is 13 bytes,
+'   bytes 0-3  ID, big-endian
+'   byte 4     DLC
+'   bytes 5-12 data, zero padded to 8 bytes
+' Heartbeat from the PC (mngWACHeartRate, on each TimerWAC tick while connected): a frame with ID &HFFFFFFFF and
+' DLC 0, which the gateway discards; it keeps the link alive. The gateway announces itself with a UDP datagram
+' to port 55555 (its code in bytes 60-90), which RemoteSearch lists.
 Module WAC
     Private Const FRAME_LEN As Integer = 13
     Private wacClient As TcpClient = Nothing

@@ -52,7 +52,8 @@ Module updater
             End If
         Catch ex As Exception
             logMuto(ex)
-            If showResult Then MetroFramework.MetroMessageBox.Show(main, mui.Get_String_From_Tag("TAG54", "Verifica o download degli aggiornamenti non riuscito"))
+            WaitPanel.disposeWait(False, False)
+            If showResult Then MetroFramework.MetroMessageBox.Show(main, mui.Get_String_From_Tag("TAG54", "Verifica o installazione degli aggiornamenti non riuscita"))
         Finally
             WaitPanel.disposeWait(False, False)
             main.Enabled = True

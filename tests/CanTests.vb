@@ -56,6 +56,7 @@ Public Class CanTests
         Dim regs = Path.GetTempFileName()
         Dim sim As Process = Nothing
         UiThread.Run(Sub()
+                         answerer.Start()
                          Dim f = UiThread.MainForm()
                          ' Alarm word: bit 15 (summary) and bit 14, the load check, whose register holds text 2.
                          File.WriteAllLines(regs, {f.password_lv0.Address & "=0", f.password_lv1.Address & "=0", f.hw_version.Address & "=2",
@@ -64,8 +65,8 @@ Public Class CanTests
                                                    f.lefUID.Address & "=0", f.allarme_active.Address & "=" & &HC000, f.alarmMatrix(14).Address & "=2",
                                                    f.allarme_active2.Address & "=0"})
                          sim = startEcuSim(regs)
-                         answerer.Start()
                          Try
+                             f.enableByPassword("<MASTER_PASSWORD>", True)
                              f.CANBusViaPEAKToolStripMenuItem.PerformClick()
                              invoke(f, "ButtonRefreshPCAN_Click", f.ButtonRefreshPCAN)
                              Assert.Equal("PCAN_USB 1 (51h)", f.ComboBoxPCANChannels.Text)
@@ -92,6 +93,7 @@ Public Class CanTests
                          Finally
                              answerer.Stop()
                              If Gestione_device.xConnected Then f.stop_connection()
+                             f.enableByPassword("", True)
                              If Not sim.HasExited Then sim.Kill()
                              File.Delete(regs)
                              Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", Nothing)
@@ -126,7 +128,9 @@ Public Class CanTests
                                End Sub) With {.IsBackground = True}
         node.Start()
         UiThread.Run(Sub()
+                         answerer.Start()
                          UiThread.MainForm()
+                         answerer.Stop()
                          Gestione_device.commMode = Gestione_device.COMM_CHANNEL.PEAK
                          Gestione_device.currentChannel = &H51
                          CAN_BUS.destCanNode = 3

@@ -9,9 +9,8 @@ Public Class UpdaterTests
     Private ReadOnly files As New Dictionary(Of String, String)
     Private ReadOnly requested As New List(Of String)
     Private ReadOnly runningVersion As String = versioneSoftware
+    Private ReadOnly serverUrl As String = Global.TALRATIX.My.MySettings.Default.UpdateServerUrl
     Private shownChangelog As String = Nothing
-    ' the instance that updater shows
-    Private ReadOnly viewer As ChangeLogViewer = Global.TALRATIX.My.MyProject.Forms.ChangeLogViewer
 
     Public Sub New()
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
@@ -23,8 +22,25 @@ Public Class UpdaterTests
         Dim t As New Threading.Thread(AddressOf serve) With {.IsBackground = True}
         t.Start()
         Global.TALRATIX.My.MySettings.Default("UpdateServerUrl") = url
-        Form1.io = Form1.getInstance()
-        AddHandler viewer.Shown, AddressOf viewerShown
+    End Sub
+
+    ''' <summary>The quiet check as Form1_Load runs it, on the UI thread; a ChangeLogViewer that opens is
+    ''' read and closed.</summary>
+    Private Sub quietCheck()
+        UiThread.Run(Sub()
+                         Form1.io = Form1.getInstance()
+                         Dim viewer = Global.TALRATIX.My.MyProject.Forms.ChangeLogViewer
+                         Dim onShown As EventHandler = Sub()
+                                                           shownChangelog = viewer.RichTextBox1.Text
+                                                           viewer.DialogResult = DialogResult.Cancel
+                                                       End Sub
+                         AddHandler viewer.Shown, onShown
+                         Try
+                             updater.doUpdateDownloadTask(False, False)
+                         Finally
+                             RemoveHandler viewer.Shown, onShown
+                         End Try
+                     End Sub)
     End Sub
 
     Private Sub serve()
@@ -46,13 +62,8 @@ Public Class UpdaterTests
         End Try
     End Sub
 
-    Private Sub viewerShown(sender As Object, e As EventArgs)
-        shownChangelog = viewer.RichTextBox1.Text
-        viewer.DialogResult = DialogResult.Cancel
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        RemoveHandler viewer.Shown, AddressOf viewerShown
+        Global.TALRATIX.My.MySettings.Default("UpdateServerUrl") = serverUrl
         versioneSoftware = runningVersion
         server.Close()
     End Sub
@@ -62,11 +73,11 @@ Public Class UpdaterTests
         versioneSoftware = "1.0.0.9"
         files("version.txt") = "1.0.0.10" & vbCrLf
         files("changelog.txt") = "1.0.0.10 -->" & vbCrLf & "- ten" & vbCrLf & "1.0.0.9 -->" & vbCrLf & "- nine" & vbCrLf
-        updater.doUpdateDownloadTask(False, False)
+        quietCheck()
         Assert.NotNull(shownChangelog)
         Assert.Contains("- ten", shownChangelog)
         Assert.DoesNotContain("- nine", shownChangelog)
-        Assert.True(Form1.getInstance().CercaAggiornamentiToolStripMenuItem.Enabled)
+        UiThread.Run(Sub() Assert.True(Form1.getInstance().CercaAggiornamentiToolStripMenuItem.Enabled))
     End Sub
 
     <Theory>
@@ -76,7 +87,7 @@ Public Class UpdaterTests
         versioneSoftware = "1.0.0.9"
         files("version.txt") = serverVersion
         files("changelog.txt") = serverVersion & " -->" & vbCrLf & "- x"
-        updater.doUpdateDownloadTask(False, False)
+        quietCheck()
         Assert.Equal({"version.txt"}, requested)
         Assert.Null(shownChangelog)
     End Sub
@@ -84,8 +95,8 @@ Public Class UpdaterTests
     <Fact>
     Public Sub ServerDown_QuietCheckStaysQuietAndEnablesTheMenu()
         server.Stop()
-        updater.doUpdateDownloadTask(False, False)
+        quietCheck()
         Assert.Null(shownChangelog)
-        Assert.True(Form1.getInstance().CercaAggiornamentiToolStripMenuItem.Enabled)
+        UiThread.Run(Sub() Assert.True(Form1.getInstance().CercaAggiornamentiToolStripMenuItem.Enabled))
     End Sub
 End Class

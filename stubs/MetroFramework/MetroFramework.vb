@@ -256,6 +256,15 @@ Namespace MetroFramework.Controls
         Public Property Style As MetroColorStyle
         Public Property Theme As MetroThemeStyle
         Public Property UseSelectable As Boolean
+        ' Like MetroTrackBar: a transparent back colour is allowed and Scroll carries ScrollEventArgs.
+        Public Shadows Event Scroll As ScrollEventHandler
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
+        Protected Overrides Sub OnScroll(e As EventArgs)
+            MyBase.OnScroll(e)
+            RaiseEvent Scroll(Me, New ScrollEventArgs(ScrollEventType.ThumbPosition, Value))
+        End Sub
     End Class
 
     Public Class MetroProgressBar
