@@ -22,7 +22,8 @@ Partial Public Class Form1
         For offset = 0 To immagine.Length - 1 Step 32
             If Not riuscito Then Exit For
             showWait(titolo, offset, immagine.Length, -1, -1, False)
-            Dim blocco = immagine.Skip(offset).Take(32).ToArray()
+            Dim blocco(Math.Min(32, immagine.Length - offset) - 1) As Byte
+            Array.Copy(immagine, offset, blocco, 0, blocco.Length)
             riuscito = at.RDW_Command("FD" & offset.ToString("X8") & "=" & BitConverter.ToString(blocco).Replace("-", ""), rispostaAttesa:="OK") = "OK"
         Next
         If riuscito Then riuscito = at.RDW_Command("FE", rispostaAttesa:="OK", timeout:=5000) = "OK"

@@ -17,11 +17,13 @@ Partial Public Class Form1
 #Region "GESTIONE IMMAGINI"
     Sub loadImages()
         Try
-            Dim imagesFolder As String = Application.StartupPath & "\Icons"
+            ' Built with the system separator: Image.FromFile hands the path to the native image loader,
+            ' which Mono's MONO_IOMAP does not map, so a "\" path fails there.
+            Dim imagesFolder As String = System.IO.Path.Combine(Application.StartupPath, "Icons")
             If Not System.IO.Directory.Exists(imagesFolder) Then
                 System.IO.Directory.CreateDirectory(imagesFolder)
             End If
-            imagesFolder = imagesFolder & "\"
+            imagesFolder = imagesFolder & System.IO.Path.DirectorySeparatorChar
             If System.IO.File.Exists(imagesFolder & "CONNESSO") Then
                 imageconnesso = Image.FromFile(imagesFolder & "CONNESSO")
             End If

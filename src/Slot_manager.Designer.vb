@@ -273,7 +273,7 @@ Partial Class Slot_manager
         '
         'GroupBox2
         '
-        Me.GroupBox2.AutoSize = True
+        Me.GroupBox2.AutoSize = False ' Mono sizes it past its content, over the grids below
         Me.GroupBox2.Controls.Add(Me.TextBoxNGRUPPI)
         Me.GroupBox2.Controls.Add(Me.ListBoxGroups)
         Me.GroupBox2.Controls.Add(Me.Panel1)
@@ -467,6 +467,7 @@ Partial Class Slot_manager
         '
         'DataGridViewPar
         '
+        Me.DataGridViewPar.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewPar.BackgroundColor = System.Drawing.Color.WhiteSmoke
         Me.DataGridViewPar.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewPar.Dock = System.Windows.Forms.DockStyle.Fill

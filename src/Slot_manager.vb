@@ -829,12 +829,14 @@ Public Class Slot_manager
 
         'Genero il datagrid per i parametri come dei diagnosi
         DataGridViewPar.Columns.Clear()
+        ' Mono's grid fails sizing by content while columns are added (here at every opening), so
+        ' the mode is set back once they are in.
+        DataGridViewPar.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         ' Par columns are cloned from Var so both grids share the field order and the type items.
         ' caricaGruppo and ButtonSave index fields by column position.
         For Each column As DataGridViewColumn In DataGridViewVar.Columns
             DataGridViewPar.Columns.Add(column.Clone)
         Next
-        ' Sized by content only once the columns are in: Mono's grid fails sizing a column added after.
         DataGridViewPar.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
         LabelTimerInterval.Text = Form1.io.Timer.Interval
         Try

@@ -117,7 +117,8 @@ Namespace Peak.Can.Basic
                 Dim c As New Canale With {.Sock = New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))}
                 c.Sock.Connect(IPAddress.Loopback, porta())
                 Try
-                    c.Sock.Send(New Byte() {}, 0)
+                    ' Mono's UdpClient.Send drops an empty datagram; the socket itself sends it.
+                    c.Sock.Client.Send(New Byte() {})
                 Catch ex As SocketException
                     c.NoAck = True
                 End Try

@@ -13,6 +13,7 @@ Public Class AtTests
     Private WithEvents answerer As New Timer With {.Interval = 100}
     Private ReadOnly regs As String = Path.GetTempFileName()
     Private sim As Process
+    Private masterPrima As Boolean
 
     ' Answers Yes to every modal box the program opens and keeps its text.
     Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
@@ -30,7 +31,13 @@ Public Class AtTests
         Return Directory.GetFiles(Path.Combine(Path.GetDirectoryName(thisFile), "..", "stubs", "EcuSim", "bin"), "EcuSim.exe", SearchOption.AllDirectories).First()
     End Function
 
+    ' As master, so that the licence's serial check of readInfo does not refuse the stand-in's serial.
     Private Sub startSim(ParamArray righe As String())
+        UiThread.Run(Sub()
+                         masterPrima = UiThread.MainForm().allowMaster
+                         UiThread.MainForm().allowMaster = True
+                         answerer.Start()
+                     End Sub)
         File.WriteAllLines(regs, righe)
         Dim probe As New Sockets.UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
         Dim port = CType(probe.Client.LocalEndPoint, IPEndPoint).Port.ToString
@@ -46,15 +53,14 @@ Public Class AtTests
         Assert.True(listening.Wait(10000))
     End Sub
 
-    Private Function requestedLef(f As Form1) As FieldInfo
-        Return GetType(Form1).GetField("iECURequestedLEFID", BindingFlags.NonPublic Or BindingFlags.Instance)
-    End Function
+    Private ReadOnly requestedLef As FieldInfo = GetType(Form1).GetField("iECURequestedLEFID", BindingFlags.NonPublic Or BindingFlags.Instance)
 
     Public Sub Dispose() Implements IDisposable.Dispose
         UiThread.Run(Sub()
                          answerer.Stop()
                          If Gestione_device.xConnected Then UiThread.MainForm().stop_connection() Else Gestione_device.DisconnessioneDispositivo(UiThread.MainForm())
                          UiThread.MainForm().CANBusViaPEAKToolStripMenuItem.PerformClick()
+                         UiThread.MainForm().allowMaster = masterPrima
                      End Sub)
         If sim IsNot Nothing AndAlso Not sim.HasExited Then sim.Kill()
         File.Delete(regs)
@@ -67,14 +73,13 @@ Public Class AtTests
                          Dim f = UiThread.MainForm()
                          f.CANBusSerialeViaPEAKToolStripMenuItem.PerformClick()
                          GetType(Form1).GetMethod("ButtonRefreshPCAN_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
-                         answerer.Start()
                          GetType(Form1).GetMethod("PictureBoxConnect_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.PictureBoxConnect, EventArgs.Empty})
                          Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
                          Assert.Equal(17, CInt(CAN_BUS.destCanNode))
                          Assert.Contains(": KWSAFE ", f.LabelHWFwVersion.Text)
                          Assert.Contains(": Standard ", f.LabelSeriesModel.Text)
                          Assert.EndsWith(": 123456", f.LabelMatricola.Text)
-                         Assert.Equal(1, requestedLef(f).GetValue(f))
+                         Assert.Equal(1, requestedLef.GetValue(f))
 
                          Assert.Equal("OK", f.at.RDW_Command("", "08", "34", False, True, "", 2000, 5))
                          Assert.Equal("34", f.at.RDW_Command("", "08", "", True, False, "", 2000, 5))
@@ -95,14 +100,14 @@ Public Class AtTests
                          Assert.True(Gestione_device.initHandlerConnection(f, False))
                          CAN_BUS.destCanNode = 17
                          f.at.LavoraRETE_CAN = True
-                         requestedLef(f).SetValue(f, 2)
+                         requestedLef.SetValue(f, 2)
 
                          ' The device lacks category and serial, so it answers R00 with its error line.
                          f.readInfo()
                          Assert.Contains(": ERR ", f.LabelHWFwVersion.Text)
                          Assert.Contains(": " & errore & " ", f.LabelSeriesModel.Text)
                          Assert.EndsWith(": " & errore, f.LabelMatricola.Text)
-                         Assert.Equal(-1, requestedLef(f).GetValue(f))
+                         Assert.Equal(-1, requestedLef.GetValue(f))
 
                          ' No reply at all (no device at node 18): only the hardware field is left, empty.
                          CAN_BUS.destCanNode = 18

@@ -10,26 +10,25 @@ Public Class ScreenTests
     Private WithEvents answerer As New Timer With {.Interval = 100}
     Private typed As String
 
-    ' Closes every modal box the program opens and keeps its text.
+    ' Types the password into the box that Form1 opens and confirms it; closes every other modal
+    ' box the program opens and keeps its text.
     Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
-        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso Not TypeOf x Is PasswordInputBox).ToList()
-            Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
-            frm.DialogResult = DialogResult.OK
+        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+            Dim box = TryCast(frm, PasswordInputBox)
+            If box IsNot Nothing Then
+                box.TextBoxInput.Text = typed
+                box.ButtonOK.PerformClick()
+            Else
+                Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
+                frm.DialogResult = DialogResult.OK
+            End If
         Next
-    End Sub
-
-    ' Types the password into the box that Form1 opens, and confirms it.
-    Private Sub typePassword(sender As Object, e As EventArgs)
-        Dim box = Global.TALRATIX.My.MyProject.Forms.PasswordInputBox
-        box.TextBoxInput.Text = typed
-        box.ButtonOK.PerformClick()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         UiThread.Run(Sub()
                          answerer.Dispose()
-                         RemoveHandler Global.TALRATIX.My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
                          UiThread.MainForm().enableByPassword("", True)
                      End Sub)
     End Sub
@@ -42,7 +41,6 @@ Public Class ScreenTests
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
                          typed = password
-                         AddHandler Global.TALRATIX.My.MyProject.Forms.PasswordInputBox.Shown, AddressOf typePassword
                          answerer.Start()
                          f.InserisciPasswordToolStripMenuItem.PerformClick()
                          Assert.Equal(granted, f.allowService)

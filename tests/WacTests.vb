@@ -41,7 +41,7 @@ Public Class WacTests
     End Sub
 
     <Fact>
-    Public Sub ConnectThroughTheGateway_ReadsTheEcu_AndLosesItWhenTheGatewayStops()
+    Public Sub ConnectThroughTheGateway_ShowsTheEcu_ReadsAndAppliesAParameter_LosesItWhenTheGatewayStops()
         Dim tcpProbe As New Sockets.TcpListener(IPAddress.Loopback, 0), udpProbe As New Sockets.UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
         tcpProbe.Start()
         Dim psi As New ProcessStartInfo("mono") With {.UseShellExecute = False, .RedirectStandardOutput = True}
