@@ -118,7 +118,7 @@ Namespace Peak.Can.Basic
                 c.Sock.Connect(IPAddress.Loopback, porta())
                 Try
                     ' Mono's UdpClient.Send drops an empty datagram; the socket itself sends it.
-                    c.Sock.Client.Send(New Byte() {})
+                    c.Sock.Client.SendTo(New Byte() {}, New IPEndPoint(IPAddress.Loopback, porta()))
                 Catch ex As SocketException
                     c.NoAck = True
                 End Try
