@@ -133,6 +133,10 @@ Partial Public Class Form1
         reset_rinfo_data()
         io = Me
         WaitPanel.initPWP(PanelPWP)
+        ' Restacked in the designer's order (the password panel, then the tab control, over the
+        ' prototypes that appendVar clones): Mono draws the prototypes over the tab control until then.
+        TabControlMain.BringToFront()
+        PanelPassword.BringToFront()
         mngMissingTags() 'Verifica i dati presenti in alcuni controlli che possono essere caricati da salvataggi esterni, in caso di campi required senza Tag (quindi non valorizzati nel designer) toglie la barra di errore 
         Timer.Interval = My.Settings.ParTimerInterval
 
