@@ -115,16 +115,14 @@ Public Class Comandi_AT
         Return ""
     End Function
 
-    ''' <summary>USB connect: the device must answer R00; then the connect picture turns to stop and the poll
-    ''' timer starts, as Gestione_device.Connessione does for the CAN modes.</summary>
+    ''' <summary>USB connect: the device must answer R00; then Gestione_device.Connessione turns the
+    ''' connect picture to stop and starts the poll timer, as for the CAN modes.</summary>
     Public Function Connessione(parent As Form1) As String
         Try
             Dim r = RDW_Command("R00")
             If Not r.Contains("|") Then Return "KO"
             CONN_DEV = IIf(r.Split("|")(0) = "KWSAFE", GR_DEV.KIWISAFE, GR_DEV.LMPCX)
-            parent.PictureBoxConnect.BackgroundImage = My.Resources.s_top
-            parent.Timer.Start()
-            Return "OK"
+            Return Gestione_device.Connessione(parent)
         Catch ex As Exception
             AggiornaLog(ex)
             Return "KO"
