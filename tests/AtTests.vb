@@ -1,7 +1,5 @@
 Imports System.IO
-Imports System.Net
 Imports System.Reflection
-Imports System.Runtime.CompilerServices
 Imports TALRATIX
 
 ''' <summary>AT-command devices in "COM virtuale su PEAK": Form1's connect and readInfo against EcuSim's AT
@@ -9,27 +7,10 @@ Imports TALRATIX
 Public Class AtTests
     Implements IDisposable
 
-    Private ReadOnly shown As New List(Of String)
-    Private WithEvents answerer As New Timer With {.Interval = 100}
+    Private ReadOnly answerer As New Answerer(DialogResult.Yes)
     Private ReadOnly regs As String = Path.GetTempFileName()
     Private sim As Process
     Private masterPrima As Boolean
-
-    ' Answers Yes to every modal box the program opens and keeps its text.
-    Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
-        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-            Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
-            frm.DialogResult = DialogResult.Yes
-        Next
-    End Sub
-
-    ' EcuSim.exe next to the tests, else the one built in stubs/EcuSim/bin.
-    Private Function ecuSimExe(<CallerFilePath> Optional thisFile As String = "") As String
-        Dim here = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe")
-        If File.Exists(here) Then Return here
-        Return Directory.GetFiles(Path.Combine(Path.GetDirectoryName(thisFile), "..", "stubs", "EcuSim", "bin"), "EcuSim.exe", SearchOption.AllDirectories).First()
-    End Function
 
     ' As master, so that the licence's serial check of readInfo does not refuse the stand-in's serial.
     Private Sub startSim(ParamArray righe As String())
@@ -39,18 +20,7 @@ Public Class AtTests
                          answerer.Start()
                      End Sub)
         File.WriteAllLines(regs, righe)
-        Dim probe As New Sockets.UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
-        Dim port = CType(probe.Client.LocalEndPoint, IPEndPoint).Port.ToString
-        probe.Close()
-        Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", port)
-        Dim psi As New ProcessStartInfo("mono", """" & ecuSimExe() & """ """ & regs & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables("TALRATIX_CAN_PORT") = port
-        psi.EnvironmentVariables("TALRATIX_WAC_PORT") = "0"
-        Dim listening As New Threading.ManualResetEventSlim(False)
-        sim = Process.Start(psi)
-        AddHandler sim.OutputDataReceived, Sub() listening.Set()
-        sim.BeginOutputReadLine()
-        Assert.True(listening.Wait(10000))
+        sim = startEcuSim(regs)
     End Sub
 
     Private ReadOnly requestedLef As FieldInfo = GetType(Form1).GetField("iECURequestedLEFID", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -62,7 +32,7 @@ Public Class AtTests
                          UiThread.MainForm().CANBusViaPEAKToolStripMenuItem.PerformClick()
                          UiThread.MainForm().allowMaster = masterPrima
                      End Sub)
-        If sim IsNot Nothing AndAlso Not sim.HasExited Then sim.Kill()
+        stopEcuSim(sim)
         File.Delete(regs)
     End Sub
 
@@ -72,9 +42,9 @@ Public Class AtTests
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
                          f.CANBusSerialeViaPEAKToolStripMenuItem.PerformClick()
-                         GetType(Form1).GetMethod("ButtonRefreshPCAN_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
-                         GetType(Form1).GetMethod("PictureBoxConnect_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.PictureBoxConnect, EventArgs.Empty})
-                         Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
+                         invoca(f, "ButtonRefreshPCAN_Click", f)
+                         invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                         Assert.True(Gestione_device.xConnected, String.Join(" | ", answerer.shown))
                          Assert.Equal(17, CInt(CAN_BUS.destCanNode))
                          Assert.Contains(": KWSAFE ", f.LabelHWFwVersion.Text)
                          Assert.Contains(": Standard ", f.LabelSeriesModel.Text)
@@ -96,7 +66,7 @@ Public Class AtTests
                          Dim f = UiThread.MainForm()
                          Dim errore = Language.mui.Get_String_From_Tag("TAG134", "Errore")
                          f.CANBusSerialeViaPEAKToolStripMenuItem.PerformClick()
-                         GetType(Form1).GetMethod("ButtonRefreshPCAN_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
+                         invoca(f, "ButtonRefreshPCAN_Click", f)
                          Assert.True(Gestione_device.initHandlerConnection(f, False))
                          CAN_BUS.destCanNode = 17
                          f.at.LavoraRETE_CAN = True

@@ -1,55 +1,13 @@
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.Reflection
-Imports System.Runtime.CompilerServices
 Imports System.Threading
 Imports TALRATIX
 
 ''' <summary>CAN through the PEAK adapter: Form1's connect path against EcuSim, and the ECU protocol's
 ''' error paths against a scripted node on the virtual bus.</summary>
 Public Class CanTests
-    Private ReadOnly shown As New List(Of String)
-    Private WithEvents answerer As New Windows.Forms.Timer With {.Interval = 100}
-
-    ' Answers Yes to every modal box the program opens and keeps its text.
-    Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
-        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-            Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
-            frm.DialogResult = DialogResult.Yes
-        Next
-    End Sub
-
-    Private Sub invoke(f As Form1, handler As String, sender As Object)
-        GetType(Form1).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {sender, EventArgs.Empty})
-    End Sub
-
-    ' EcuSim.exe next to the tests, else the one built in stubs/EcuSim/bin.
-    Private Function ecuSimExe(<CallerFilePath> Optional thisFile As String = "") As String
-        Dim here = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe")
-        If File.Exists(here) Then Return here
-        Dim bin = Path.Combine(Path.GetDirectoryName(thisFile), "..", "stubs", "EcuSim", "bin")
-        Return Directory.GetFiles(bin, "EcuSim.exe", SearchOption.AllDirectories).First()
-    End Function
-
-    ''' <summary>Starts EcuSim on free ports (the program's bus follows TALRATIX_CAN_PORT) and waits until it listens.</summary>
-    Private Function startEcuSim(regs As String) As Process
-        Dim udpProbe As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0)), tcpProbe As New TcpListener(IPAddress.Loopback, 0)
-        tcpProbe.Start()
-        Dim psi As New ProcessStartInfo("mono", """" & ecuSimExe() & """ """ & regs & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables("TALRATIX_CAN_PORT") = CType(udpProbe.Client.LocalEndPoint, IPEndPoint).Port.ToString
-        psi.EnvironmentVariables("TALRATIX_WAC_PORT") = CType(tcpProbe.LocalEndpoint, IPEndPoint).Port.ToString
-        udpProbe.Close()
-        tcpProbe.Stop()
-        Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", psi.EnvironmentVariables("TALRATIX_CAN_PORT"))
-        Dim sim = Process.Start(psi)
-        Dim listening As New ManualResetEventSlim(False)
-        AddHandler sim.OutputDataReceived, Sub() listening.Set()
-        sim.BeginOutputReadLine()
-        Assert.True(listening.Wait(10000))
-        Return sim
-    End Function
+    Private ReadOnly answerer As New Answerer(DialogResult.Yes)
 
     <Fact>
     Public Sub ConnectThroughPeak_ShowsTheEcuAndItsAlarm_ReconnectsAndLosesTheEcuWhenItStops()
@@ -59,19 +17,16 @@ Public Class CanTests
                          answerer.Start()
                          Dim f = UiThread.MainForm()
                          ' Alarm word: bit 15 (summary) and bit 14, the load check, whose register holds text 2.
-                         File.WriteAllLines(regs, {f.password_lv0.Address & "=0", f.password_lv1.Address & "=0", f.hw_version.Address & "=2",
-                                                   f.firwmare_H.Address & "=258", f.firwmare_L.Address & "=772", f.categoria_fw.Address & "=1",
-                                                   f.modello.Address & "=3", f.matricola_H.Address & "=1", f.matricola_L.Address & "=2",
-                                                   f.lefUID.Address & "=0", f.allarme_active.Address & "=" & &HC000, f.alarmMatrix(14).Address & "=2",
-                                                   f.allarme_active2.Address & "=0"})
+                         File.WriteAllLines(regs, registriEcu(f, f.lefUID.Address & "=0", f.allarme_active.Address & "=" & &HC000,
+                                                              f.alarmMatrix(14).Address & "=2", f.allarme_active2.Address & "=0"))
                          sim = startEcuSim(regs)
                          Try
                              f.enableByPassword("<MASTER_PASSWORD>", True)
                              f.CANBusViaPEAKToolStripMenuItem.PerformClick()
-                             invoke(f, "ButtonRefreshPCAN_Click", f.ButtonRefreshPCAN)
+                             invoca(f, "ButtonRefreshPCAN_Click", f.ButtonRefreshPCAN)
                              Assert.Equal("PCAN_USB 1 (51h)", f.ComboBoxPCANChannels.Text)
-                             invoke(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
-                             Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
+                             invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             Assert.True(Gestione_device.xConnected, String.Join(" | ", answerer.shown))
                              Assert.Equal(1, CAN_BUS.destCanNode)
                              Assert.Contains(Language.VERSIONI_HW(2) & " ", f.LabelHWFwVersion.Text)
                              Assert.Contains(": 1.2.3.4 ", f.LabelHWFwVersion.Text)
@@ -80,23 +35,22 @@ Public Class CanTests
                              f.mng_alarm()
                              Assert.Equal(Language.ALLARMI_LCHECK(2), f.LabelActiveAlarm.Text)
 
-                             invoke(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
                              Assert.False(Gestione_device.xConnected)
-                             invoke(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
-                             Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
+                             invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             Assert.True(Gestione_device.xConnected, String.Join(" | ", answerer.shown))
 
                              sim.Kill()
                              sim.WaitForExit()
                              f.mng_alarm()
-                             Assert.Contains(Language.mui.Get_String_From_Tag("TAG190", "Connessione persa"), shown)
+                             Assert.Contains(Language.mui.Get_String_From_Tag("TAG190", "Connessione persa"), answerer.shown)
                              Assert.False(Gestione_device.xConnected)
                          Finally
                              answerer.Stop()
                              If Gestione_device.xConnected Then f.stop_connection()
                              f.enableByPassword("", True)
-                             If Not sim.HasExited Then sim.Kill()
+                             stopEcuSim(sim)
                              File.Delete(regs)
-                             Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", Nothing)
                          End Try
                      End Sub)
     End Sub

@@ -1,47 +1,15 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
-Imports System.Threading
 Imports TALRATIX
 
 ''' <summary>Clone: the loaded slot's parameters saved to a file and imported back into the ECU.</summary>
 Public Class CloneTests
-    Private ReadOnly shown As New List(Of String)
-    Private WithEvents answerer As New Windows.Forms.Timer With {.Interval = 100}
+    Private ReadOnly answerer As New Answerer(DialogResult.Yes)
 
     ' Section "Motore": a value at &H300 and a curve of 2 points at &H310..&H313; section "Fabbrica"
     ' holds a factory-level parameter (&H320) that a master does not see.
     Private Shared ReadOnly slotClone As String = crp.EncryptData("Clone|77|0" & vbCrLf &
         "Motore$$0300|Soglia|text|1|0||||||2#0310|Curva|curve|1|0|2|||||2$global" & vbCrLf &
         "Fabbrica$$0320|Segreto|text|1|2||||||2$global")
-
-    ' Answers every modal box the program opens and keeps its text.
-    Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
-        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-            Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
-            frm.DialogResult = DialogResult.Yes
-        Next
-    End Sub
-
-    ''' <summary>EcuSim on free ports (next to the tests), started on regs; returns once it listens.</summary>
-    Private Shared Function startEcuSim(regs As String) As Process
-        Dim probe As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0)), tcp As New TcpListener(IPAddress.Loopback, 0)
-        tcp.Start()
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe") & """ """ & regs & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables("TALRATIX_CAN_PORT") = CType(probe.Client.LocalEndPoint, IPEndPoint).Port.ToString
-        psi.EnvironmentVariables("TALRATIX_WAC_PORT") = CType(tcp.LocalEndpoint, IPEndPoint).Port.ToString
-        probe.Close()
-        tcp.Stop()
-        Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", psi.EnvironmentVariables("TALRATIX_CAN_PORT"))
-        Dim sim = Process.Start(psi)
-        Dim listening As New ManualResetEventSlim(False)
-        AddHandler sim.OutputDataReceived, Sub() listening.Set()
-        sim.BeginOutputReadLine()
-        Assert.True(listening.Wait(10000))
-        Return sim
-    End Function
 
     <Fact>
     Public Sub SavedFileHoldsTheSeenParameters_ImportPutsThemBackAndStores()
@@ -51,10 +19,7 @@ Public Class CloneTests
         UiThread.Run(Sub()
                          answerer.Start()
                          Dim f = UiThread.MainForm()
-                         Dim info = {f.password_lv0.Address & "=0", f.password_lv1.Address & "=0", f.hw_version.Address & "=2",
-                                     f.firwmare_H.Address & "=258", f.firwmare_L.Address & "=772", f.categoria_fw.Address & "=1",
-                                     f.modello.Address & "=3", f.matricola_H.Address & "=1", f.matricola_L.Address & "=2",
-                                     f.lefUID.Address & "=77", f.allarme_active.Address & "=0", f.allarme_active2.Address & "=0"}
+                         Dim info = registriEcu(f, f.lefUID.Address & "=77", f.allarme_active.Address & "=0", f.allarme_active2.Address & "=0")
                          File.WriteAllLines(regs, info.Concat({"768=12", "784=1", "785=2", "786=30", "787=40", "800=5"}))
                          sim = startEcuSim(regs)
                          Try
@@ -64,9 +29,9 @@ Public Class CloneTests
                              f.loadSalvataggi()
                              f.enableByPassword("<MASTER_PASSWORD>", True)
                              f.CANBusViaPEAKToolStripMenuItem.PerformClick()
-                             GetType(Form1).GetMethod("ButtonRefreshPCAN_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.ButtonRefreshPCAN, EventArgs.Empty})
-                             GetType(Form1).GetMethod("PictureBoxConnect_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.PictureBoxConnect, EventArgs.Empty})
-                             Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
+                             invoca(f, "ButtonRefreshPCAN_Click", f.ButtonRefreshPCAN)
+                             invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             Assert.True(Gestione_device.xConnected, String.Join(" | ", answerer.shown))
                              Assert.True(f.SalvaConfigurazioneSuFileToolStripMenuItem.Enabled And f.ImportaConfigurazioneDaFileToolStripMenuItem.Enabled)
 
                              Assert.Equal(2, f.salvaConfigurazione(lexcan))
@@ -79,17 +44,16 @@ Public Class CloneTests
                              ' stored: EcuSim wrote its map back to the file
                              Assert.Contains("768=12", File.ReadAllLines(regs))
                              Assert.Contains("786=30", File.ReadAllLines(regs))
-                             Assert.EndsWith(Language.mui.Get_String_From_Tag("TAG647", "Parametri scritti: ") & "2", shown.Last())
+                             Assert.EndsWith(Language.mui.Get_String_From_Tag("TAG647", "Parametri scritti: ") & "2", answerer.shown.Last())
                          Finally
                              answerer.Stop()
                              If Gestione_device.xConnected Then f.stop_connection()
                              f.enableByPassword("", True)
-                             If Not sim.HasExited Then sim.Kill()
+                             stopEcuSim(sim)
                              SlotUtils.saveSlots.Clear()
                              SlotUtils.writeSlotsToDB()
                              File.Delete(regs)
                              File.Delete(lexcan)
-                             Environment.SetEnvironmentVariable("TALRATIX_CAN_PORT", Nothing)
                          End Try
                      End Sub)
     End Sub
@@ -114,13 +78,13 @@ Public Class CloneTests
                              File.Copy(lexcom, lex, True)
 
                              Assert.Equal(-1, f.importaConfigurazione(lexcom))
-                             Assert.Equal(Language.mui.Get_String_From_Tag("TAG649", "Il file di parametri non è adatto alla modalità di connessione attuale!"), shown.Last())
+                             Assert.Equal(Language.mui.Get_String_From_Tag("TAG649", "Il file di parametri non è adatto alla modalità di connessione attuale!"), answerer.shown.Last())
                              Assert.Equal({"768=1", "800=1"}, File.ReadAllLines(luf))
 
                              ' the factory parameter at 800 is not one a master sees: it fails
                              Assert.Equal(1, f.importaConfigurazione(lex))
                              Assert.Equal({"768=7", "800=1"}, File.ReadAllLines(luf))
-                             Assert.EndsWith("800", shown.Last())
+                             Assert.EndsWith("800", answerer.shown.Last())
                          Finally
                              answerer.Stop()
                              f.stopTimer()

@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Reflection
 Imports TALRATIX
 
 ''' <summary>The Parameters tab: a section loaded into the grid, read and written through the offline file.</summary>
@@ -46,10 +45,6 @@ Public Class ParTests
     Private Shared Function registro(file As String, address As Integer) As String
         Return IO.File.ReadAllLines(file).Single(Function(l) l.StartsWith(address & "=")).Split("="c)(1)
     End Function
-
-    Private Shared Sub clic(b As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
-    End Sub
 
     Private Shared Function valore(f As Form1, riga As Integer) As DataGridViewCell
         Return f.DataGridViewPar.Rows(riga).Cells(f.ColumnValue.Index)
@@ -114,16 +109,13 @@ Public Class ParTests
         conGriglia(Sub(f, file)
                        Dim cell = valore(f, 6)
                        Dim visti As New List(Of Point)
-                       Dim t As New Timer With {.Interval = 100}
-                       AddHandler t.Tick, Sub()
-                                              Dim ed = Application.OpenForms.OfType(Of CurveEditor).FirstOrDefault()
-                                              If ed Is Nothing OrElse Not ed.Visible Then Return
-                                              t.Stop()
-                                              visti.AddRange(ed.getSeries())
-                                              ed.DataGridViewPoints.Rows(2).Cells(1).Value = 77
-                                              ed.MetroButton1.PerformClick()
-                                          End Sub
-                       t.Start()
+                       Dim t = quando(Function(x) TypeOf x Is CurveEditor,
+                                      Sub(frm)
+                                          Dim ed = DirectCast(frm, CurveEditor)
+                                          visti.AddRange(ed.getSeries())
+                                          ed.DataGridViewPoints.Rows(2).Cells(1).Value = 77
+                                          ed.MetroButton1.PerformClick()
+                                      End Sub)
                        ' as DataGridViewPar_CellClick runs the curve cell
                        cell.Tag(1) = cell.Tag(0).DynamicInvoke(cell.Tag(1), f.DataGridViewPar.Rows(6))
                        t.Dispose()

@@ -6,25 +6,17 @@ Imports TALRATIX
 Public Class ScreenTests
     Implements IDisposable
 
-    Private ReadOnly shown As New List(Of String)
-    Private WithEvents answerer As New Timer With {.Interval = 100}
     Private typed As String
 
     ' Types the password into the box that Form1 opens and confirms it; closes every other modal
     ' box the program opens and keeps its text.
-    Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
-        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-            Dim box = TryCast(frm, PasswordInputBox)
-            If box IsNot Nothing Then
-                box.TextBoxInput.Text = typed
-                box.ButtonOK.PerformClick()
-            Else
-                Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
-                frm.DialogResult = DialogResult.OK
-            End If
-        Next
-    End Sub
+    Private ReadOnly answerer As New Answerer(DialogResult.OK, Function(frm)
+                                                                   Dim box = TryCast(frm, PasswordInputBox)
+                                                                   If box Is Nothing Then Return False
+                                                                   box.TextBoxInput.Text = typed
+                                                                   box.ButtonOK.PerformClick()
+                                                                   Return True
+                                                               End Function)
 
     Public Sub Dispose() Implements IDisposable.Dispose
         UiThread.Run(Sub()
@@ -47,9 +39,9 @@ Public Class ScreenTests
                          Assert.False(f.allowMaster)
                          If granted Then
                              Assert.Equal("Service", f.LabelAllowedRoba.Text)
-                             Assert.Empty(shown)
+                             Assert.Empty(answerer.shown)
                          Else
-                             Assert.Equal({"Password sconosciuta"}, shown)
+                             Assert.Equal({"Password sconosciuta"}, answerer.shown)
                          End If
                      End Sub)
     End Sub

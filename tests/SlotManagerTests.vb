@@ -32,22 +32,6 @@ Public Class SlotManagerTests
                      End Sub)
     End Sub
 
-    ''' <summary>Runs answer on the modal window that the next click opens, then closes it if still open.</summary>
-    Private Shared Sub quando(cerca As Func(Of Form, Boolean), answer As Action(Of Form))
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim frm = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso cerca(x))
-                               If frm Is Nothing Then Return
-                               t.Dispose()
-                               Try
-                                   answer(frm)
-                               Finally
-                                   If frm.Visible Then frm.Close()
-                               End Try
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>Answers the next name prompt (InputBox) with text, or cancels it when text is Nothing.</summary>
     Private Shared Sub rispondi(text As String)
         quando(Function(x) x.GetType() Is GetType(Form), Sub(box)

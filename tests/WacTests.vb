@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Reflection
 Imports TALRATIX
 
 ''' <summary>WiFi through the WAC gateway: Form1's connect button against EcuSim's gateway, and the
@@ -10,8 +8,7 @@ Public Class WacTests
 
     Private ReadOnly cfg As Global.TALRATIX.My.MySettings = Global.TALRATIX.My.MySettings.Default
     Private ReadOnly savedHistory As New Specialized.StringCollection
-    Private ReadOnly shown As New List(Of String)
-    Private WithEvents answerer As New Timer With {.Interval = 100}
+    Private ReadOnly answerer As New Answerer(DialogResult.Yes)
 
     Public Sub New()
         If cfg.WACIPHistory IsNot Nothing Then
@@ -27,29 +24,8 @@ Public Class WacTests
                      End Sub)
     End Sub
 
-    ' Answers Yes to every modal box the program opens and keeps its text.
-    Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
-        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-            Dim t = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            shown.Add(If(t Is Nothing, frm.Text, t.GetValue(frm)))
-            frm.DialogResult = DialogResult.Yes
-        Next
-    End Sub
-
-    Private Sub clickConnect(f As Form1)
-        GetType(Form1).GetMethod("PictureBoxConnect_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.PictureBoxConnect, EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub ConnectThroughTheGateway_ShowsTheEcu_ReadsAndAppliesAParameter_LosesItWhenTheGatewayStops()
-        Dim tcpProbe As New Sockets.TcpListener(IPAddress.Loopback, 0), udpProbe As New Sockets.UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
-        tcpProbe.Start()
-        Dim psi As New ProcessStartInfo("mono") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables("TALRATIX_WAC_PORT") = CType(tcpProbe.LocalEndpoint, IPEndPoint).Port.ToString
-        psi.EnvironmentVariables("TALRATIX_CAN_PORT") = CType(udpProbe.Client.LocalEndPoint, IPEndPoint).Port.ToString
-        tcpProbe.Stop()
-        udpProbe.Close()
-        Environment.SetEnvironmentVariable("TALRATIX_WAC_PORT", psi.EnvironmentVariables("TALRATIX_WAC_PORT"))
         Dim regs = Path.GetTempFileName()
         Dim sim As Process = Nothing
         UiThread.Run(Sub()
@@ -57,20 +33,15 @@ Public Class WacTests
                          Dim info = {f.password_lv0, f.password_lv1, f.hw_version, f.firwmare_H, f.firwmare_L, f.categoria_fw,
                                      f.modello, f.matricola_H, f.matricola_L, f.lefUID, f.allarme_active, f.allarme_active2}
                          File.WriteAllLines(regs, info.Select(Function(v) v.Address & "=" & If(v Is f.matricola_L, 4321, 0)).Concat({"100=7"}))
-                         psi.Arguments = """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EcuSim.exe") & """ """ & regs & """"
-                         Dim listening As New Threading.ManualResetEventSlim(False)
-                         sim = Process.Start(psi)
-                         AddHandler sim.OutputDataReceived, Sub() listening.Set()
-                         sim.BeginOutputReadLine()
+                         sim = startEcuSim(regs)
                          Dim master = f.allowMaster
                          Try
-                             Assert.True(listening.Wait(10000))
                              f.allowMaster = True
                              f.WiFiViaWACToolStripMenuItem.PerformClick()
                              answerer.Start()
                              f.ComboBoxWACIP.Text = "127.0.0.1"
-                             clickConnect(f)
-                             Assert.True(Gestione_device.xConnected, String.Join(" | ", shown))
+                             invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
+                             Assert.True(Gestione_device.xConnected, String.Join(" | ", answerer.shown))
                              Assert.Equal("127.0.0.1", f.ComboBoxWACIP.Items(0))
                              Assert.EndsWith(": 4321", f.LabelMatricola.Text)
                              ' a parameter (address &H64) read, edited and applied through the gateway, then read back
@@ -80,7 +51,7 @@ Public Class WacTests
                              Assert.Equal(7D, CDec(cell.Value))
                              f.DataGridViewPar.CurrentCell = cell
                              cell.Value = "9"
-                             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ButtonApply, {EventArgs.Empty})
+                             clic(f.ButtonApply)
                              cell.Value = "?"
                              f.readPar(f.DataGridViewPar.Rows(0))
                              Assert.Equal(9D, CDec(cell.Value))
@@ -88,15 +59,14 @@ Public Class WacTests
                              sim.Kill()
                              sim.WaitForExit()
                              f.mng_alarm()
-                             Assert.Contains(Language.mui.Get_String_From_Tag("TAG190", "Connessione persa"), shown)
+                             Assert.Contains(Language.mui.Get_String_From_Tag("TAG190", "Connessione persa"), answerer.shown)
                              Assert.False(Gestione_device.xConnected)
                          Finally
                              answerer.Stop()
                              f.allowMaster = master
                              If Gestione_device.xConnected Then f.stop_connection()
-                             If Not sim.HasExited Then sim.Kill()
+                             stopEcuSim(sim)
                              File.Delete(regs)
-                             Environment.SetEnvironmentVariable("TALRATIX_WAC_PORT", Nothing)
                              f.CANBusViaPEAKToolStripMenuItem.PerformClick()
                          End Try
                      End Sub)
@@ -108,21 +78,21 @@ Public Class WacTests
                          Dim f = UiThread.MainForm()
                          cfg.WACIPHistory.Clear()
                          For i = 1 To 6
-                             f.pushWACIPHistory("10.0.0." & i)
+                             f.pushWACIPHistory("127.0.0." & i)
                          Next
-                         f.pushWACIPHistory("10.0.0.3")
-                         Assert.Equal({"10.0.0.3", "10.0.0.6", "10.0.0.5", "10.0.0.4", "10.0.0.2"}, f.ComboBoxWACIP.Items.Cast(Of String))
+                         f.pushWACIPHistory("127.0.0.3")
+                         Assert.Equal({"127.0.0.3", "127.0.0.6", "127.0.0.5", "127.0.0.4", "127.0.0.2"}, f.ComboBoxWACIP.Items.Cast(Of String))
 
                          f.WiFiViaWACToolStripMenuItem.PerformClick()
                          answerer.Start()
                          Try
                              f.ComboBoxWACIP.Text = "999.1.1.1"
-                             clickConnect(f)
+                             invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
                          Finally
                              answerer.Stop()
                              f.CANBusViaPEAKToolStripMenuItem.PerformClick()
                          End Try
-                         Assert.Equal({Language.mui.Get_String_From_Tag("TAG273", "Quello inserito non è un indirizzo IP valido!")}, shown)
+                         Assert.Equal({Language.mui.Get_String_From_Tag("TAG273", "Quello inserito non è un indirizzo IP valido!")}, answerer.shown)
                          Assert.Equal(5, cfg.WACIPHistory.Count)
                          Assert.False(cfg.WACIPHistory.Contains("999.1.1.1"))
                          Assert.False(Gestione_device.xConnected)
