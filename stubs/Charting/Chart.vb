@@ -1,5 +1,5 @@
-' Stand-in for the Chart control of System.Windows.Forms.DataVisualization (Mono's Chart throws
-' NotImplementedException in ChartAreas.Add). It keeps the chart areas and series that the curve
+' Stand-in for the Chart control of System.Windows.Forms.DataVisualization (Mono leaves its Chart
+' unimplemented: ChartAreas.Add fails). It keeps the chart areas and series that the curve
 ' editor sets, draws each series as a line with markers in the first chart area, maps pixels to
 ' values both ways and finds the point under the mouse. An axis whose Minimum or Maximum is NaN
 ' takes it from the points (from 0 up to the largest value plus a tenth).
