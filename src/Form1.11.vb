@@ -33,7 +33,7 @@ Partial Public Class Form1
     ''' CAN or when the model register cannot be read.
     ''' </summary>
     Public Function getModel() As String
-        If Not xConnected Or commMode = COMM_CHANNEL.USB Or commMode = COMM_CHANNEL.CANCOM Then Return ""
+        If Not xConnected Or atMode() Then Return ""
         Dim rx = TALRATIX_CAN_COMM.TALRATIX_getVal(modello.Address, Nothing, 5000)
         If rx.Errore OrElse rx.Valore < 0 OrElse rx.Valore >= Language.MODELLI.Length Then Return ""
         Return Language.MODELLI(rx.Valore)
@@ -104,7 +104,7 @@ Partial Public Class Form1
     Private Function readRegister(address As Integer, varType As KeyValuePair(Of String, String)) As String
         If atMode() Then
             If IsNothing(varType.Key) Then Return "-1"
-            Dim risposta As String = at.RDW_Command("R" & varType.Key & address.ToString("X4"))
+            Dim risposta As String = at.RDW_Command("", varType.Key, lettura:=True, indirizzo:=address)
             If risposta = "" Or risposta = "ERR" Then Return "-1"
             Return risposta
         End If
@@ -165,7 +165,7 @@ Partial Public Class Form1
             End If
             For Each v As String In valori
                 If atMode() Then
-                    If IsNothing(varType.Key) OrElse at.RDW_Command("W" & varType.Key & address.ToString("X4") & "=" & v) <> "OK" Then Return False
+                    If IsNothing(varType.Key) OrElse at.RDW_Command("", varType.Key, v, scrittura:=True, indirizzo:=address) <> "OK" Then Return False
                 Else
                     If TALRATIX_CAN_COMM.TALRATIX_setVal(address, v, varType).Errore Then Return False
                 End If

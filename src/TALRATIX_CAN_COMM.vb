@@ -119,13 +119,11 @@ Module TALRATIX_CAN_COMM
 
     ''' <summary>The ECU takes the values set so far into use (Applica).</summary>
     Public Function TALRATIX_apply(Optional timeout As Integer = 1000) As TALRATIX_MSG_RESULT
-        If TALRATIX_LOCAL_FILE.Length > 0 Then Return New TALRATIX_MSG_RESULT
         Return request(TALRATIX_CMD.APPLY, 0, 0, timeout)
     End Function
 
     ''' <summary>The ECU stores its values in its permanent memory (Salva).</summary>
     Public Function TALRATIX_write(Optional timeout As Integer = 1000) As TALRATIX_MSG_RESULT
-        If TALRATIX_LOCAL_FILE.Length > 0 Then Return New TALRATIX_MSG_RESULT
         Return request(TALRATIX_CMD.STORE, 0, 0, timeout)
     End Function
 
@@ -133,15 +131,16 @@ Module TALRATIX_CAN_COMM
     Public Function TALRATIX_ConfirmLef(text As String, Optional timeout As Integer = 1000) As TALRATIX_MSG_RESULT
         Dim uid As Integer
         If Not Integer.TryParse(text, uid) OrElse uid < 0 OrElse uid > UShort.MaxValue Then Return New TALRATIX_MSG_RESULT With {.Errore = True}
-        If TALRATIX_LOCAL_FILE.Length > 0 Then Return New TALRATIX_MSG_RESULT
         Return request(TALRATIX_CMD.LEF_UNLOCK, 0, uid, timeout)
     End Function
 
     ''' <summary>
     ''' Sends one request to CAN_BUS.destCanNode and waits up to timeout ms for its reply. Frames that are not a
     ''' reply to the PC, or come from another node, or answer another command or address, are skipped.
+    ''' With the local file (get and set go to it before this) there is nothing to send and it succeeds.
     ''' </summary>
     Private Function request(cmd As TALRATIX_CMD, address As Integer, value As Integer, timeout As Integer) As TALRATIX_MSG_RESULT
+        If TALRATIX_LOCAL_FILE.Length > 0 Then Return New TALRATIX_MSG_RESULT
         Dim res As New TALRATIX_MSG_RESULT With {.Errore = True}
         Try
             Dim req As New TALRATIX_MSG With {.CMD = cmd, .SNODE = MY_NODE, .DNODE = CByte(CAN_BUS.destCanNode), .ADDR = CUShort(address), .VALUE = CUShort(value)}

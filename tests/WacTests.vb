@@ -30,9 +30,7 @@ Public Class WacTests
         Dim sim As Process = Nothing
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
-                         Dim info = {f.password_lv0, f.password_lv1, f.hw_version, f.firwmare_H, f.firwmare_L, f.categoria_fw,
-                                     f.modello, f.matricola_H, f.matricola_L, f.lefUID, f.allarme_active, f.allarme_active2}
-                         File.WriteAllLines(regs, info.Select(Function(v) v.Address & "=" & If(v Is f.matricola_L, 4321, 0)).Concat({"100=7"}))
+                         File.WriteAllLines(regs, registriEcu(f, f.lefUID.Address & "=0", f.allarme_active.Address & "=0", f.allarme_active2.Address & "=0", "100=7"))
                          sim = startEcuSim(regs)
                          Dim master = f.allowMaster
                          Try
@@ -43,7 +41,7 @@ Public Class WacTests
                              invoca(f, "PictureBoxConnect_Click", f.PictureBoxConnect)
                              Assert.True(Gestione_device.xConnected, String.Join(" | ", answerer.shown))
                              Assert.Equal("127.0.0.1", f.ComboBoxWACIP.Items(0))
-                             Assert.EndsWith(": 4321", f.LabelMatricola.Text)
+                             Assert.EndsWith(": 65538", f.LabelMatricola.Text)
                              ' a parameter (address &H64) read, edited and applied through the gateway, then read back
                              Assert.True(f.__caricaSalvataggio("Param$$64|P|text|1|0||||0||2$global", f.ListBoxParSection))
                              Dim cell = f.DataGridViewPar.Rows(0).Cells(f.ColumnValue.Index)
