@@ -212,8 +212,6 @@ Partial Public Class Form1
         Me.ColumnOffset.Visible = master
         Me.ColumnNotes.Visible = master
         Me.ColumnVarType.Visible = master
-        Me.ColumnGetVal.Visible = master
-        Me.ColumnSetVal.Visible = master
     End Sub
 
 #End Region
@@ -386,6 +384,8 @@ Partial Public Class Form1
     Public Sub readPar(row As Object)
         Try
             Dim myPar As String = readValue(addrFromRow(row), row.cells(ColumnType.Index).value, row.cells(ColumnTypeExtra.Index).value, comCmdFromRow(row))
+            ' readValue gives "-1" for a failed read, which the Catch below shows.
+            If myPar = "-1" Then Throw New InvalidOperationException("read failed")
             ' Only numeric readings are scaled and offset; anything else is shown as read.
             If (IsNumeric(myPar)) Then
                 myPar = dividiPerMoltiplicatore(myPar, getMultiplier(row.cells(ColumnMultiplier.Index).value))
@@ -409,7 +409,8 @@ Partial Public Class Form1
     ''' appended unchanged. Non-numeric items become 0.
     ''' </summary>
     Public Function dividiPerMoltiplicatore(ByVal value As String, ByVal molt As moltiplicatore)
-        Dim stra As String() = value.Split("-")
+        ' A plain number (a negative one too) is one value; "-" separates curves only.
+        Dim stra As String() = If(IsNumeric(value), {value}, value.Split("-"))
         Dim ris As String = ""
         For i = 0 To stra.Length - 1
             Dim strb() As String = stra(i).Split("~")

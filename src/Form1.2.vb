@@ -173,6 +173,7 @@ Partial Public Class Form1
         MetroStyleManager.Theme = MetroThemeStyle.Light
         Me.TabControlMain.TabPages.Remove(Me.MetroTabPageLogbook)
         MetroStyleManager.Style = MetroColorStyle.Lime
+        If IsNumeric(My.Settings.MetroStyle) Then MetroStyleManager.Style = CInt(My.Settings.MetroStyle)
         Me.RisparmioEnergeticoToolStripMenuItem.Visible = False
         Me.ExtraToolStripMenuItem.Visible = False
         Me.AlarmToolstripMenu.Visible = False
@@ -506,14 +507,14 @@ Partial Public Class Form1
             Dim tabControl As New MetroTabControl
             tabControl.StyleManager = Me.MetroStyleManager
             tabControl.Dock = DockStyle.Fill
-            ' Adding the page to the new control takes it out of TabControlMain, since a
-            ' control has only one parent. bringBackTo is attached so the page can return when
-            ' the window closes.
-            tabControl.TabPages.Add(Me.TabControlMain.SelectedTab)
             frm.Controls.Add(tabControl)
             AddHandler frm.FormClosing, AddressOf bringBackTo
 
             frm.Show()
+            ' Adding the page to the new control takes it out of TabControlMain, since a
+            ' control has only one parent. bringBackTo is attached so the page can return when
+            ' the window closes.
+            tabControl.TabPages.Add(Me.TabControlMain.SelectedTab)
             cloneFormStyle(frm)
         End If
     End Sub

@@ -334,6 +334,7 @@ Partial Public Class Form1
             Else
                 If At.Connessione(Me) = "KO" Then ' verifichiamo cominciando dalla connessione USB cosa sia connesso al nostro PC
                     connesso = "KO"
+                    MetroFramework.MetroMessageBox.Show(Me, mui.Get_String_From_Tag("TAG42", "Device not connected"))
                     Exit Try
                 End If
             End If

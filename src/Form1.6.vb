@@ -127,7 +127,7 @@ Partial Public Class Form1
                         If obj(4) = "" Then obj(4) = 0
                         ' The allowance array lists the levels that stay hidden, so the method
                         ' returns True on the first item whose level is not in it. With no rights,
-                        ' levels 0, 1 and 2 are hidden; with service only, factory and application
+                        ' levels 1, 2 and 3 are hidden; with service only, factory and application
                         ' are hidden; with master but not verbose, only factory is hidden. A level
                         ' that is not a number throws, the catch logs it, and the section stays
                         ' hidden.

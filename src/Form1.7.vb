@@ -82,6 +82,7 @@ Partial Public Class Form1
 
     Private Sub loadSearchResult(result As List(Of Tuple(Of Integer, Integer)))
         searchParResult = result
+        searchParCurrentIndex = 0
         showSearchParBox()
     End Sub
 

@@ -1168,13 +1168,13 @@ Module FunzioniVarie
             Dim decStream As CryptoStream
             Try
                 encryptedBytes = Convert.FromBase64String(encryptedtext)
+                ms = New MemoryStream()
+                decStream = New CryptoStream(ms, TripleDes.CreateDecryptor(), CryptoStreamMode.Write)
+                decStream.Write(encryptedBytes, 0, encryptedBytes.Length)
+                decStream.FlushFinalBlock()
             Catch ex As Exception
                 Return ""
             End Try
-            ms = New MemoryStream()
-            decStream = New CryptoStream(ms, TripleDes.CreateDecryptor(), CryptoStreamMode.Write)
-            decStream.Write(encryptedBytes, 0, encryptedBytes.Length)
-            decStream.FlushFinalBlock()
             Return Encoding.Unicode.GetString(ms.ToArray)
         End Function
     End Class

@@ -278,7 +278,7 @@ Public Class Slot_manager
                     If IsNumeric(fields(j)) = False Then
                         fields(j) = 0
                     Else
-                        If fields(j) >= TryCast(DataGridViewVar.Columns(j), DataGridViewComboBoxColumn).Items.Count Then
+                        If fields(j) < 0 OrElse fields(j) >= TryCast(DataGridViewVar.Columns(j), DataGridViewComboBoxColumn).Items.Count Then
                             fields(j) = 0
                         End If
                     End If
@@ -319,7 +319,7 @@ Public Class Slot_manager
                     If IsNumeric(fields(j)) = False Then
                         fields(j) = 0
                     Else
-                        If fields(j) >= TryCast(DataGridViewPar.Columns(j), DataGridViewComboBoxColumn).Items.Count Then
+                        If fields(j) < 0 OrElse fields(j) >= TryCast(DataGridViewPar.Columns(j), DataGridViewComboBoxColumn).Items.Count Then
                             fields(j) = 0
                         End If
                     End If

@@ -30,9 +30,10 @@ Public Enum OEM
     ELTATIX = 12
 End Enum
 
-''' <summary>The access level of a section, as its slot row stores it.</summary>
+''' <summary>The access level of a slot row (its "Nascosto" value, as parameterVisible reads it):
+''' 0 is shown to everyone, 2 to service, 1 to master, 3 to Master Verbose only.</summary>
 Public Enum ACCESS_LEVEL
-    CLIENT_APPLICATION = 0
-    CLIENT_SERVICE = 1
-    CLIENT_FACTORY = 2
+    CLIENT_APPLICATION = 1
+    CLIENT_SERVICE = 2
+    CLIENT_FACTORY = 3
 End Enum

@@ -10,13 +10,11 @@ Public Class AtTests
     Private ReadOnly answerer As New Answerer(DialogResult.Yes)
     Private ReadOnly regs As String = Path.GetTempFileName()
     Private sim As Process
-    Private masterPrima As Boolean
 
     ' As master, so that the licence's serial check of readInfo does not refuse the stand-in's serial.
     Private Sub startSim(ParamArray righe As String())
         UiThread.Run(Sub()
-                         masterPrima = UiThread.MainForm().allowMaster
-                         UiThread.MainForm().allowMaster = True
+                         UiThread.MainForm().enableByPassword("<MASTER_PASSWORD>", True)
                          answerer.Start()
                      End Sub)
         File.WriteAllLines(regs, righe)
@@ -30,7 +28,7 @@ Public Class AtTests
                          answerer.Stop()
                          If Gestione_device.xConnected Then UiThread.MainForm().stop_connection() Else Gestione_device.DisconnessioneDispositivo(UiThread.MainForm())
                          UiThread.MainForm().CANBusViaPEAKToolStripMenuItem.PerformClick()
-                         UiThread.MainForm().allowMaster = masterPrima
+                         UiThread.MainForm().enableByPassword("", True)
                      End Sub)
         stopEcuSim(sim)
         File.Delete(regs)

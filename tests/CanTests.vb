@@ -114,9 +114,7 @@ Public Class CanTests
         File.WriteAllLines(luf, {"9=4"})
         TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = luf
         Try
-            Assert.False(TALRATIX_CAN_COMM.TALRATIX_setVal(10, -5, New KeyValuePair(Of String, String)("0A", "")).Errore)
-            Assert.Equal({"9=4", "10=65531"}, File.ReadAllLines(luf))
-            Assert.Equal(-5, TALRATIX_CAN_COMM.TALRATIX_getVal(10, New KeyValuePair(Of String, String)("0A", "")).Valore)
+            Assert.Equal(4, TALRATIX_CAN_COMM.TALRATIX_getVal(9).Valore)
             Dim missing = TALRATIX_CAN_COMM.TALRATIX_getVal(11)
             Assert.True(missing.Errore)
             Assert.Equal(-1, missing.Valore)

@@ -9,7 +9,7 @@ Public Class CloneTests
     ' holds a factory-level parameter (&H320) that a master does not see.
     Private Shared ReadOnly slotClone As String = crp.EncryptData("Clone|77|0" & vbCrLf &
         "Motore$$0300|Soglia|text|1|0||||||2#0310|Curva|curve|1|0|2|||||2$global" & vbCrLf &
-        "Fabbrica$$0320|Segreto|text|1|2||||||2$global")
+        "Fabbrica$$0320|Segreto|text|1|3||||||2$global")
 
     <Fact>
     Public Sub SavedFileHoldsTheSeenParameters_ImportPutsThemBackAndStores()

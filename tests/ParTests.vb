@@ -7,7 +7,7 @@ Public Class ParTests
 
     ' address|name|type|multiplier|hidden|extra|unit|help|offset|notes|var type
     Private Const SEZIONE As String = "Param$$" &
-        "64|Scalato|text|10|0||V||-5||2#" &
+        "64|Scalato|text|10|0||V||-5||3#" &
         "65|Acceso|bool|1|0||||0||2#" &
         "66|Inverso|inverse-bool|1|0||||0||2#" &
         "67|Modo|combo|1|0|0=Off&1=On&2=Auto|||0||2#" &
@@ -57,17 +57,21 @@ Public Class ParTests
     End Sub
 
     <Fact>
-    Public Sub GetShowsScaledValue_SetWritesRawValue()
+    Public Sub GetShowsScaledValue_SetWritesRawValue_FailedReadShowsError()
         conGriglia(Sub(f, file)
                        Dim row = f.DataGridViewPar.Rows(0)
                        f.readPar(row)
                        Assert.Equal(20D, CDec(valore(f, 0).Value))     ' 250 / 10 - 5
-                       IO.File.WriteAllLines(file, {"100=400"})
+                       IO.File.WriteAllLines(file, {"100=65166"})      ' signed ("0A"): -370
                        f.readPar(row)
-                       Assert.Equal(35D, CDec(valore(f, 0).Value))
-                       valore(f, 0).Value = CStr(12.5D)
+                       Assert.Equal(-42D, CDec(valore(f, 0).Value))
+                       valore(f, 0).Value = CStr(-41.5D)
                        f.writePar(row)
-                       Assert.Equal("175", registro(file, 100))     ' (12.5 + 5) * 10
+                       Assert.Equal("65171", registro(file, 100))   ' (-41.5 + 5) * 10 = -365
+                       ' address 105 is no longer in the file
+                       f.readPar(f.DataGridViewPar.Rows(5))
+                       Assert.Equal("?", valore(f, 5).Value)
+                       Assert.Equal(Color.FromArgb(189, 33, 48), f.DataGridViewPar.Rows(5).DefaultCellStyle.BackColor)
                    End Sub)
     End Sub
 

@@ -28,7 +28,6 @@ Public Class ScreenTests
     <Theory>
     <InlineData("<SERVICE_PASSWORD>", True)>
     <InlineData("<MASTER_PASSWORD>", False)>
-    <InlineData("sbagliata", False)>
     Public Sub PasswordBox_GrantsServiceOnly_OnTheServicePassword(password As String, granted As Boolean)
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()

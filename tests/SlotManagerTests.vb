@@ -46,12 +46,13 @@ Public Class SlotManagerTests
 
     <Fact>
     Public Sub GroupTypedIntoTheGrids_IsSavedAndReadBack()
-        nelManager({"Prova|7|0" & vbCrLf & "Motore$$"},
+        ' -1 (a "Tipo variabile" left unpicked) loads as N/A
+        nelManager({"Prova|7|0" & vbCrLf & "Motore$$0200|Soglia|text|1|0||||0||-1|#$global"},
                    Sub(sm, f)
                        sm.ListBoxSlots.SelectedIndex = 0
                        sm.ListBoxGroups.SelectedIndex = 0
+                       Assert.Equal("N/A", sm.DataGridViewPar.Rows(0).Cells(10).Value)
                        sm.DataGridViewVar.Rows.Add("0100", "Temp", "text", "10", "0", "", "C", "", "0", "", "x08 - Intero senza segno")
-                       sm.DataGridViewPar.Rows.Add("0200", "Soglia", "text", "1", "0", "", "", "", "0", "", "N/A")
                        sm.ButtonSave.PerformClick()
 
                        Assert.Equal({"Prova|7|0", "Motore$0100|Temp|text|10|0||C||0||2|#$0200|Soglia|text|1|0||||0||0|#$global$"}, righe(0))

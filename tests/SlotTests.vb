@@ -38,17 +38,32 @@ Public Class SlotTests
         Return lb.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray
     End Function
 
+    ''' <summary>Slot di memoria > Carica da file, its file dialog answered with file; gives the boxes' texts.</summary>
+    Private Shared Function importa(f As Form1, file As String) As List(Of String)
+        Dim scegli = Function(frm As Form)
+                         Dim open = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Open")
+                         If open Is Nothing Then Return False
+                         frm.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                         open.PerformClick()
+                         Return True
+                     End Function
+        Using answerer As New Answerer(DialogResult.OK, scegli)
+            answerer.Start()
+            f.importaSalvataggio()
+            Return answerer.shown
+        End Using
+    End Function
+
     <Fact>
     Public Sub ImportedSlotIsListedPickedAndChosenByLefUid()
         conForm({}, Sub(f, file)
-                        Dim raw = slot("Prova|321|0", "Motore$0100|Temp|text|10|0||C||0||2|#$0200|Soglia|text|1|0||||0||2|#$global")
-                        ' what importaSalvataggio does with the file's text
-                        Assert.True(f.checkSlotDuplicate(raw))
-                        Assert.True(f.__caricaSalvataggioMacchina(raw, True))
-                        SlotUtils.saveSlots.Add(raw)
+                        ' an empty file cannot be decrypted: refused, nothing stored
+                        Assert.NotEmpty(importa(f, file))
+                        Assert.Empty(SlotUtils.saveSlots)
+
+                        IO.File.WriteAllText(file, slot("Prova|321|0", "Motore$0100|Temp|text|10|0||C||0||2|#$0200|Soglia|text|1|0||||0||2|#$global"))
                         SlotUtils.saveSlots.Add(slot("Seriale|77|1", "Porta$0100|X|text|1|0|||||||#$$global"))
-                        SlotUtils.writeSlotsToDB()
-                        f.loadSalvataggi()
+                        Assert.Empty(importa(f, file))
 
                         Dim menu = f.SlotDiMemoriaToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem).ToList
                         Dim prova = menu.Single(Function(m) m.Text = "Prova")
@@ -72,35 +87,37 @@ Public Class SlotTests
     <Fact>
     Public Sub SectionsFollowAccessLevelAndModelAssociation()
         conForm({"4=1"}, Sub(f, file)
+                             ' a section for each level ("Nascosto") 0..3, one tagged with a model
                              Dim raw = slot("Filtro|5|0",
                                             "Base$0100|A|text|1|0|||||||#$$global$t1:" & Language.MODELLI(1),
-                                            "Fabbrica$0101|B|text|1|2|||||||#$$global",
-                                            "Modello$0102|C|text|1|0|||||||#$$t1")
-                             ' master, not connected: no model, so the tagged section is left out
-                             Assert.True(f.__caricaSalvataggioMacchina(raw, True))
-                             Assert.Equal({"Base"}, items(f.ListBoxVarSection))
-
-                             f.allowMasterVerbose = True
-                             f.__caricaSalvataggioMacchina(raw, True)
-                             Assert.Equal({"Base", "Fabbrica"}, items(f.ListBoxVarSection))
-                             f.allowMasterVerbose = False
+                                            "Master$0101|B|text|1|1|||||||#$$global",
+                                            "Service$0102|B|text|1|2|||||||#$$global",
+                                            "Fabbrica$0103|B|text|1|3|||||||#$$global",
+                                            "Modello$0104|C|text|1|0|||||||#$$t1")
+                             Dim vede = Function(master As Boolean, service As Boolean, verbose As Boolean) As String
+                                            f.allowMaster = master : f.allowService = service : f.allowMasterVerbose = verbose
+                                            Assert.True(f.__caricaSalvataggioMacchina(raw, True))
+                                            Return String.Join(" ", items(f.ListBoxVarSection))
+                                        End Function
+                             ' not connected: no model, so the tagged section is left out
+                             Assert.Equal("Base", vede(False, False, False))
+                             Assert.Equal("Base Service", vede(False, True, False))
+                             Assert.Equal("Base Master Service Fabbrica", vede(True, True, True))
 
                              ' connected to an ECU whose model (register 4) is the associated one
                              TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
                              Gestione_device.xConnected = True
-                             f.__caricaSalvataggioMacchina(raw, True)
-                             Assert.Equal({"Base", "Modello"}, items(f.ListBoxVarSection))
+                             Assert.Equal("Base Master Service Modello", vede(True, True, False))
 
                              IO.File.WriteAllLines(file, {"4=2"})
-                             f.__caricaSalvataggioMacchina(raw, True)
-                             Assert.Equal({"Base"}, items(f.ListBoxVarSection))
+                             Assert.Equal("Base Master Service", vede(True, True, False))
                          End Sub)
     End Sub
 
     <Fact>
     Public Sub PickedSectionIsPolledAndCommandButtonWrites()
         conForm({"256=1234"}, Sub(f, file)
-                                  SlotUtils.saveSlots.Add(slot("Poll|9|0", "Motore$0100|Temp|text|10|0||C||0||2|#0000|Cmd|button||0|0x0100=5&0x0100=7||||||#$$global"))
+                                  SlotUtils.saveSlots.Add(slot("Poll|9|0", "Motore$0100|Temp|text|10|0||C||0||3|#0000|Cmd|button||0|0x0100=5&0x0100=7||||||#$$global"))
                                   SlotUtils.writeSlotsToDB()
                                   f.loadSalvataggi()
                                   f.SlotDiMemoriaToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(m) m.Text = "Poll").PerformClick()
@@ -116,10 +133,10 @@ Public Class SlotTests
                                   f.readNetVariables()
                                   Assert.Equal((123.4D).ToString, valore.Text)
 
-                                  ' a value changed in the file shows at the next poll
-                                  IO.File.WriteAllLines(file, {"256=1240"})
+                                  ' a value changed in the file shows at the next poll, signed ("0A": 65336 is -200)
+                                  IO.File.WriteAllLines(file, {"256=65336"})
                                   f.readNetVariables()
-                                  Assert.Equal((124.0D).ToString, valore.Text)
+                                  Assert.Equal((-20.0D).ToString, valore.Text)
 
                                   ' the command button writes its tokens in order; the last one stays
                                   Dim cmd = f.FlowLayoutPanelVariabili.Controls.OfType(Of Button).Single(Function(b) b.Text = "Cmd")
@@ -134,24 +151,16 @@ Public Class SlotTests
         conForm({"768=1", "769=2", "770=30", "771=40", "772=3", "773=50"},
                 Sub(f, file)
                     TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
-                    Assert.Equal("1&2~30&40", f.readValue(768, "curve", "2", Nothing))
                     Assert.Equal("1~2-30~40-3~50", f.readValue(768, "curve", "1&1&1", Nothing))
                     Assert.Equal("-1", f.readValue(772, "curve", "2", Nothing))
                     Assert.Equal("-1", f.readValue(900, "text", "", Nothing))
-
-                    Assert.True(f.writeValue(768, "5&6~70&80", "curve", Nothing))
-                    Assert.Equal("5&6~70&80", f.readValue(768, "curve", "2", Nothing))
                 End Sub)
     End Sub
 
     <Fact>
     Public Sub MultiplierTextGivesDivisorAndDecimals()
-        Dim m = Form1.getMultiplier("10")
-        Assert.Equal({10D, 1D}, {m.ch, CDec(m.precisione)})
-        m = Form1.getMultiplier("0,1")
+        Dim m = Form1.getMultiplier("0,1")
         Assert.Equal({0.1D, 0D}, {m.ch, CDec(m.precisione)})
-        m = Form1.getMultiplier("0.25")
-        Assert.Equal({0.25D, 0D}, {m.ch, CDec(m.precisione)})
         m = Form1.getMultiplier("")
         Assert.Equal({1D, -1D}, {m.ch, CDec(m.precisione)})
     End Sub

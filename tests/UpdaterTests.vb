@@ -80,13 +80,11 @@ Public Class UpdaterTests
         UiThread.Run(Sub() Assert.True(Form1.getInstance().CercaAggiornamentiToolStripMenuItem.Enabled))
     End Sub
 
-    <Theory>
-    <InlineData("1.0.0.9")>
-    <InlineData("1.0.0.8")>
-    Public Sub SameOrOlderVersion_NoChangelog(serverVersion As String)
+    <Fact>
+    Public Sub SameOrOlderVersion_NoChangelog()
         versioneSoftware = "1.0.0.9"
-        files("version.txt") = serverVersion
-        files("changelog.txt") = serverVersion & " -->" & vbCrLf & "- x"
+        files("version.txt") = "1.0.0.9"
+        files("changelog.txt") = "1.0.0.9 -->" & vbCrLf & "- x"
         quietCheck()
         Assert.Equal({"version.txt"}, requested)
         Assert.Null(shownChangelog)

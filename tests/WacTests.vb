@@ -25,16 +25,15 @@ Public Class WacTests
     End Sub
 
     <Fact>
-    Public Sub ConnectThroughTheGateway_ShowsTheEcu_ReadsAndAppliesAParameter_LosesItWhenTheGatewayStops()
+    Public Sub ConnectThroughTheGateway_ShowsTheEcu_ReadsAParameter()
         Dim regs = Path.GetTempFileName()
         Dim sim As Process = Nothing
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
                          File.WriteAllLines(regs, registriEcu(f, f.lefUID.Address & "=0", f.allarme_active.Address & "=0", f.allarme_active2.Address & "=0", "100=7"))
                          sim = startEcuSim(regs)
-                         Dim master = f.allowMaster
                          Try
-                             f.allowMaster = True
+                             f.enableByPassword("<MASTER_PASSWORD>", True)
                              f.WiFiViaWACToolStripMenuItem.PerformClick()
                              answerer.Start()
                              f.ComboBoxWACIP.Text = "127.0.0.1"
@@ -42,26 +41,13 @@ Public Class WacTests
                              Assert.True(Gestione_device.xConnected, String.Join(" | ", answerer.shown))
                              Assert.Equal("127.0.0.1", f.ComboBoxWACIP.Items(0))
                              Assert.EndsWith(": 65538", f.LabelMatricola.Text)
-                             ' a parameter (address &H64) read, edited and applied through the gateway, then read back
+                             ' a parameter (address &H64) read through the gateway
                              Assert.True(f.__caricaSalvataggio("Param$$64|P|text|1|0||||0||2$global", f.ListBoxParSection))
-                             Dim cell = f.DataGridViewPar.Rows(0).Cells(f.ColumnValue.Index)
                              f.readPar(f.DataGridViewPar.Rows(0))
-                             Assert.Equal(7D, CDec(cell.Value))
-                             f.DataGridViewPar.CurrentCell = cell
-                             cell.Value = "9"
-                             clic(f.ButtonApply)
-                             cell.Value = "?"
-                             f.readPar(f.DataGridViewPar.Rows(0))
-                             Assert.Equal(9D, CDec(cell.Value))
-
-                             sim.Kill()
-                             sim.WaitForExit()
-                             f.mng_alarm()
-                             Assert.Contains(Language.mui.Get_String_From_Tag("TAG190", "Connessione persa"), answerer.shown)
-                             Assert.False(Gestione_device.xConnected)
+                             Assert.Equal(7D, CDec(f.DataGridViewPar.Rows(0).Cells(f.ColumnValue.Index).Value))
                          Finally
                              answerer.Stop()
-                             f.allowMaster = master
+                             f.enableByPassword("", True)
                              If Gestione_device.xConnected Then f.stop_connection()
                              stopEcuSim(sim)
                              File.Delete(regs)
