@@ -31,7 +31,7 @@ Public Enum OEM
 End Enum
 
 ''' <summary>The access level of a slot row (its "Nascosto" value, as parameterVisible reads it):
-''' 0 is shown to everyone, 2 to service, 1 to master, 3 to Master Verbose only.</summary>
+''' 0 is shown to everyone, 2 from service up, 1 from master up, 3 to Master Verbose only.</summary>
 Public Enum ACCESS_LEVEL
     CLIENT_APPLICATION = 1
     CLIENT_SERVICE = 2
