@@ -7,11 +7,10 @@ Public Module Checksum
 
         Try
             Dim bytes As Byte() = File.ReadAllBytes(fileName)
-            ' A byte sum in an Integer overflows on large files. The exception is caught, and the
-            ' result is False or "".
-            Dim sum As Integer = 0
+            ' The byte sum is kept in 32 bits, so a large file wraps around instead of overflowing.
+            Dim sum As Long = 0
             For Each b As Byte In bytes
-                sum += b
+                sum = (sum + b) And &HFFFFFFFFL
             Next
             Dim fileChecksum As String = Hex(sum)
 
@@ -35,9 +34,9 @@ Public Module Checksum
 
         Try
             Dim bytes As Byte() = File.ReadAllBytes(fileName)
-            Dim sum As Integer = 0
+            Dim sum As Long = 0
             For Each b As Byte In bytes
-                sum += b
+                sum = (sum + b) And &HFFFFFFFFL
             Next
             Dim fileChecksum As String = Hex(sum)
 

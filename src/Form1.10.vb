@@ -33,11 +33,11 @@ Partial Public Class Form1
                 offset = _offset
             End If
 
-            ' For progress bars, extra holds "min&max", e.g. "0&100" gives limits {0, 100}.
-            ' Otherwise the full ULong range stays.
+            ' For progress bars, extra holds "min&max", e.g. "0&100" gives limits {0, 100}; without
+            ' that pair the bar takes the Integer range. Otherwise the full ULong range stays.
             If Type = "prg" Then
                 Dim z() As String = extra.Split("&")
-                If Not IsNothing(z) AndAlso z.Length > 1 AndAlso IsNumeric(z(0)) AndAlso IsNumeric(z(1)) Then limits = {z(0), z(1)}
+                If Not IsNothing(z) AndAlso z.Length > 1 AndAlso IsNumeric(z(0)) AndAlso IsNumeric(z(1)) Then limits = {z(0), z(1)} Else limits = {0, Integer.MaxValue}
             End If
             molt = getMultiplier(mlt)
             sAtString = _atStr

@@ -80,8 +80,8 @@ Partial Public Class Form1
         SaveFD.Filter = "LUConfigurator export file|*.LUC"
         SaveFD.FileName = splitLines(crp.DecryptData(raw))(0).Split("|")(0)
         If (SaveFD.ShowDialog() = DialogResult.OK) Then
-            ' EndsWith is case-sensitive, so a name ending in ".luc" gets ".LUC" appended as well.
-            If (Not SaveFD.FileName.EndsWith(".LUC")) Then
+            ' A name ending in ".luc" in any case keeps its extension.
+            If (Not SaveFD.FileName.EndsWith(".LUC", StringComparison.OrdinalIgnoreCase)) Then
                 SaveFD.FileName += ".LUC"
             End If
             'write file to disk
@@ -431,9 +431,8 @@ Partial Public Class Form1
                             lValue = lValue.ToString("0.00000000")
                             lValue = Math.Round(lValue, molt.precisione)
                         End If
-                        ' A numeric field holding a single item returns at once as a Decimal,
-                        ' ending the whole call.
-                        If (strd.Length <= 1) Then
+                        ' A value that is one numeric item alone returns at once as a Decimal.
+                        If (strd.Length <= 1 AndAlso strb.Length <= 1 AndAlso stra.Length <= 1) Then
                             Return lValue
                         End If
                     End If

@@ -381,7 +381,7 @@ Partial Public Class Form1
     Private Sub ImpostaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImpostaToolStripMenuItem.Click
         Dim ADI = Application.StartupPath + "/Icons/"
         Dim dr As DialogResult = OpenFileDialogLogo.ShowDialog()
-        If My.Settings.customLogo Then
+        If My.Settings.customLogo AndAlso dr = Windows.Forms.DialogResult.OK Then
             PictureBoxLogo.BackgroundImage = My.Resources.LOGOALDERIO
         End If
         If dr = Windows.Forms.DialogResult.OK Then
@@ -399,6 +399,7 @@ Partial Public Class Form1
             Catch ex As Exception
                 MsgBox("Impossibile salvare (risorsa occupata), errore: " + ex.Message)
             End Try
+            bmp.Dispose()
             MsgBox("Riavvia manualmente l'applicazione per apportare le modifiche")
         End If
     End Sub

@@ -26,6 +26,7 @@ Partial Public Class Form1
 
         If searchParResult.Count = 0 Then
             MetroLabelSearchRes.Text = Language.mui.Get_String_From_Tag("TAG308", "Nessun risultato")
+            CanNavigateSearchResult = True
             Return
         End If
 
@@ -53,6 +54,7 @@ Partial Public Class Form1
 
         If searchParResult.Count = 0 Then
             MetroLabelSearchRes.Text = Language.mui.Get_String_From_Tag("TAG308", "Nessun risultato")
+            CanNavigateSearchResult = True
             Return
         End If
 

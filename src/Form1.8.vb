@@ -31,8 +31,10 @@ Partial Public Class Form1
 
             Dim rowCels As List(Of String) = New List(Of String)
             For Each cell In row.Cells
-
-                rowCels.Add(cell.Value)
+                ' A value holding the separator, a quote or a line break is quoted, its quotes doubled.
+                Dim testo As String = If(IsNothing(cell.Value), "", CStr(cell.Value))
+                If testo.IndexOfAny((separatore & """" & vbCrLf).ToCharArray) >= 0 Then testo = """" & testo.Replace("""", """""") & """"
+                rowCels.Add(testo)
             Next
             ' Each row starts with a line break, so none follows the last row.
             bodyMail += vbCrLf & String.Join(separatore, rowCels)
@@ -44,13 +46,13 @@ Partial Public Class Form1
             Dim dataora As DateTime = DateTime.Now
 
             nome = String.Empty
-            ' At 9:05 on 3 January 2024 the parts give "20241395", so the file is
-            ' export20241395.csv; an export that gets the same name overwrites the earlier file.
+            ' At 9:05 on 3 January 2024 the parts give "202401030905", so the file is
+            ' export202401030905.csv; a second export in the same minute overwrites the first.
             nome &= dataora.Year.ToString
-            nome &= dataora.Month.ToString
-            nome &= dataora.Day.ToString
-            nome &= dataora.Hour.ToString
-            nome &= dataora.Minute.ToString
+            nome &= dataora.Month.ToString("00")
+            nome &= dataora.Day.ToString("00")
+            nome &= dataora.Hour.ToString("00")
+            nome &= dataora.Minute.ToString("00")
 
             Dim datatext As String = ""
             ' The same moment gives "3-1-2024 9:5", written as the second line of the file.
@@ -60,7 +62,7 @@ Partial Public Class Form1
 
             Dim writer As System.IO.StreamWriter
             writer = New System.IO.StreamWriter(dirname + "\export" + nome + ".csv")
-            writer.Write(testata + vbCrLf + datatext + vbCrLf + righeInt & vbCrLf & bodyMail)
+            writer.Write(testata + vbCrLf + datatext + vbCrLf + righeInt & bodyMail)
             writer.Close()
 
             MsgBox(Language.mui.Get_String_From_Tag("TAG311", "Esportazione avvenuta con successo "))

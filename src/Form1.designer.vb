@@ -2211,8 +2211,8 @@ Partial Class Form1
         '
         'OpenFileDialogLogo
         '
-        Me.OpenFileDialogLogo.Filter = """All Files|*.*|Image Files|*.jpg;*.gif;*.png;*.bmp"""
-        Me.OpenFileDialogLogo.InitialDirectory = "AppDomain.CurrentDomain.BaseDirectory "
+        Me.OpenFileDialogLogo.Filter = "All Files|*.*|Image Files|*.jpg;*.gif;*.png;*.bmp"
+        Me.OpenFileDialogLogo.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory
         '
         'Label2
         '

@@ -37,13 +37,12 @@ Public Class Form2
                             Continue While
                         End If
                         ' A line has the form label|program|arguments|icon path, and fields past
-                        ' the fourth are ignored. A line with fewer than four fields throws, and
-                        ' loading stops there; buttons already added stay.
+                        ' the fourth are ignored. Missing argument or icon fields count as empty.
                         Dim sData As String() = Sline.Split("|"c)
                         Dim sLabel As String = sData(0)
                         Dim sType As String = sData(1)
-                        Dim sCmd As String = sData(2)
-                        Dim sIcon As String = sData(3)
+                        Dim sCmd As String = If(sData.Length > 2, sData(2), "")
+                        Dim sIcon As String = If(sData.Length > 3, sData(3), "")
                         'Button per start comando
                         Dim CmdPanel As New Panel With {.Height = 30, .Width = 105, .BackgroundImageLayout = ImageLayout.Center}
                         Dim btn As New System.Windows.Forms.Button With {.Text = sLabel, .Dock = DockStyle.Fill, .FlatStyle = FlatStyle.Popup, .BackColor = Color.Transparent, .TextAlign = ContentAlignment.MiddleRight, .ImageAlign = ContentAlignment.MiddleLeft}
@@ -89,7 +88,8 @@ Public Class Form2
     End Sub
 
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
-        If PasswordTextBox.Text = "qwerty" Then
+        ' Only the SHA-1 of the password is kept, in the settings.
+        If sha1(PasswordTextBox.Text) = My.Settings.ServiceControlPasswordHash Then
             FormInfoService.Show()
             GBPassword.Visible = False
 

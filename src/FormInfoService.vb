@@ -27,9 +27,8 @@ Public Class FormInfoService
                         sLine = sr.ReadLine()
 
 
-                        ' Lines without a pipe are skipped. A line with a pipe but fewer than four
-                        ' fields throws at s(3), and the outer Catch ends the loop, so later tools
-                        ' get no button.
+                        ' Lines without a pipe are skipped. Missing argument or icon fields count as
+                        ' empty.
                         If Not sLine.Contains("|") Then
                             Continue While
                         End If
@@ -38,8 +37,8 @@ Public Class FormInfoService
 
                         sName = s(0)
                         Dim exename = s(1)
-                        Dim Param = s(2)
-                        sPath = s(3)
+                        Dim Param = If(s.Length > 2, s(2), "")
+                        sPath = If(s.Length > 3, s(3), "")
 
                         ' Panels are 105 wide in a 460-wide container, so about four fit per row.
                         oPanel = New Panel With {
@@ -92,8 +91,9 @@ Public Class FormInfoService
             Return Nothing
         End If
         Dim img As Image
-        Using stream As Stream = File.OpenRead(path)
-            img = Image.FromStream(stream)
+        ' A copy of the image stays valid after the stream closes.
+        Using stream As Stream = File.OpenRead(path), letta As Image = Image.FromStream(stream)
+            img = New Bitmap(letta)
         End Using
         Return img
     End Function

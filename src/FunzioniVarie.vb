@@ -100,7 +100,7 @@ Module FunzioniVarie
         Dim parent = ctrl.Parent
         If IsNothing(parent) Then Return True
         Dim dummy = parent.GetChildAtPoint(ctrl.Location)
-        Return Not IsNothing(dummy)
+        Return dummy Is ctrl
     End Function
 
     ''' <summary>
@@ -153,8 +153,8 @@ Module FunzioniVarie
     ''' <returns>True se la riga è stata cancellata correttamente, False in caso di errore</returns>
     Public Function deleteDGVrow(ByRef DGV As DataGridView, rowIndex As Integer) As Boolean
         Try
-            If Not IsNothing(DGV) AndAlso Not IsNothing(DGV.CurrentCell) AndAlso DGV.CurrentCell.RowIndex <= DGV.Rows.Count - 1 Then
-                DGV.Rows.RemoveAt(DGV.CurrentCell.RowIndex)
+            If Not IsNothing(DGV) AndAlso rowIndex <= DGV.Rows.Count - 1 Then
+                DGV.Rows.RemoveAt(rowIndex)
                 Return True
             End If
         Catch ex As Exception
@@ -198,14 +198,14 @@ Module FunzioniVarie
     ''' </summary>
     ''' <param name="valore">Valore da verificare</param>
     ''' <param name="array">Array all'interno del quale verificare l'indice</param>
-    ''' <returns>Indice come int</returns>
+    ''' <returns>Indice come int, -1 se il valore non c'è</returns>
     Public Function IndexOf(ByVal valore, ByVal array)
         Dim cont As Integer = 0
         For Each i As String In array
             If i = valore Then Return (cont)
             cont = cont + 1
         Next
-        Return 0
+        Return -1
     End Function
 
     ''' <summary>
@@ -241,7 +241,7 @@ Module FunzioniVarie
     ''' <returns>Nome e percorso file come string</returns>
     Public Function CreaFile(ByVal dir As String, Optional filename As String = "") As String
         Try
-            dir = dir.Replace("?", "").Replace("<", "").Replace(">", "").Replace("|", "").Replace("*", "").Replace(".", "")
+            dir = dir.Replace("?", "").Replace("<", "").Replace(">", "").Replace("|", "").Replace("*", "")
             filename = filename.Replace("?", "").Replace(":", "").Replace("<", "").Replace(">", "").Replace("|", "").Replace("*", "").Replace("/", "").Replace("\", "")
             If dir.EndsWith("\") Or dir.EndsWith("/") Then dir = dir.Substring(0, dir.Length - 1)
             If Not Directory.Exists(dir) Then Directory.CreateDirectory(dir)
@@ -264,11 +264,11 @@ Module FunzioniVarie
     ''' <param name="coordinata">Coordinata come Double (es. 3842.5935)</param>
     ''' <param name="decimali">Decimali alla quale arrotondare il rapporto</param>
     ''' <returns>Long con le coordinate decimali arrotondate o 0 in caso di errore</returns>
-    ''' <remarks>Alla stringa va accodato ,E o ,N a seconda se la coordinata è est/nord o ovest/sud</remarks>
+    ''' <remarks>Alla stringa va accodato ,N ,E ,S o ,W; le coordinate sud e ovest tornano negative</remarks>
     Public Function FcoordinToDec(ByVal coordinata As String, Optional ByVal decimali As Integer = 6) As Single
         Try
             If coordinata.Equals("0,N") Or coordinata.Equals("0,E") Then Return 0
-            If coordinata.Length < 3 Or (Not coordinata.EndsWith(",N") And Not coordinata.EndsWith(",E")) Then Return 0
+            If coordinata.Length < 3 Or (Not coordinata.EndsWith(",N") And Not coordinata.EndsWith(",E") And Not coordinata.EndsWith(",S") And Not coordinata.EndsWith(",W")) Then Return 0
 
             If coordinata.Contains("N") Or coordinata.Contains("E") Then
                 coordinata = ((coordinata.Substring(coordinata.Length - 9, 7) / 60) + coordinata.Substring(0, coordinata.Length - 9))
@@ -289,8 +289,9 @@ Module FunzioniVarie
     ''' <returns>Image</returns>
     Public Function SafeImageFromFile(ByVal path As String) As Image
         If Not File.Exists(path) Then Return Nothing
-        Using str As Stream = File.OpenRead(path)
-            Return Image.FromStream(str)
+        ' A copy of the image stays valid after the stream closes.
+        Using str As Stream = File.OpenRead(path), img As Image = Image.FromStream(str)
+            Return New Bitmap(img)
         End Using
     End Function
 
@@ -725,6 +726,7 @@ Module FunzioniVarie
     Public Function AreSameImage(ByVal I1 As Image, ByVal I2 As Image) As Boolean
         Dim B1 As Bitmap = I1
         Dim B2 As Bitmap = I2
+        If B1.Size <> B2.Size Then Return False
         For W As Integer = 0 To B1.Width - 1
             For H As Integer = 0 To B2.Height() - 1
                 If (B1.GetPixel(W, H) <> B2.GetPixel(W, H)) Then Return False
@@ -763,6 +765,7 @@ Module FunzioniVarie
             g.CopyFromScreen(New Point(sourcePoint.X - ctrl.Location.X, sourcePoint.Y - ctrl.Location.Y), Point.Empty, bounds.Size)
         End Using
         result.Save(fileName, System.Drawing.Imaging.ImageFormat.Png)
+        result.Dispose()
     End Sub
 
     ''' <summary>

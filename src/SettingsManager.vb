@@ -51,7 +51,7 @@ Public Class SettingsManager
         Dim path As String = Application.StartupPath + "/Icons/"
         Dim DialogResult As DialogResult
         DialogResult = Form1.OpenFileDialogLogo.ShowDialog
-        If My.Settings.customLogo = True Then
+        If My.Settings.customLogo = True AndAlso DialogResult = DialogResult.OK Then
             Form1.PictureBoxLogo.BackgroundImage = My.Resources.LOGOALDERIO
         End If
         If DialogResult = DialogResult.OK Then
@@ -77,6 +77,7 @@ Public Class SettingsManager
                        ex.Message)
 
             End Try
+            img.Dispose()
 
 
             MsgBox("Riavvia manualmente l'applicazione per apportare le modifiche")

@@ -42,7 +42,7 @@ Public Class SingleChoiceInputBox
         ' already writes into currentChoice.
         ReDim currentChoice(entryList.Length)
         If preChecked.Length < entryList.Length Then
-            ReDim preChecked(entryList.Length)
+            ReDim Preserve preChecked(entryList.Length)
         End If
 
         'sel/desel/ok/cancel

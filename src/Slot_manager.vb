@@ -34,11 +34,8 @@ Public Class Slot_manager
             DataGridViewVar.Rows.Clear()
             For s As Integer = 0 To SlotUtils.saveSlots.Count - 1
                 Dim lines As String() = FunzioniVarie.splitLines(defines.crp.DecryptData(SlotUtils.saveSlots(s)))
-                ' Entries that decrypt to fewer than two lines, a header without groups, are not
-                ' listed.
-                If (lines.Length < 2) Then
-                    Continue For
-                End If
+                ' Entries that decrypt to fewer than two lines, a header without groups, are
+                ' listed too, so that a list index is always a saveSlots index.
                 Dim macchinaName As String = lines(0).Split("|")(0)
                 'Aggiungo l'oggetto allo storage e alla listbox
                 macchine.Add(lines)
@@ -121,7 +118,7 @@ Public Class Slot_manager
         ' The associated models live in field 4 of the first group line, as
         ' "tag:model1,model2;tag2:model3". An entry without ":" or with empty model names adds
         ' nothing.
-        If (lines(1).Split("$").Length > 4) Then
+        If (lines.Length > 1 AndAlso lines(1).Split("$").Length > 4) Then
             Dim modelliAssociatiStr = lines(1).Split("$")(4)
             'Modelli associati
             Dim modelliAssociatiAR = modelliAssociatiStr.Split(";")
@@ -262,6 +259,8 @@ Public Class Slot_manager
                 i = i + 1
                 Continue Do
             End If
+            ' A row with fewer fields than columns gets the missing ones empty.
+            If fields.Length < DataGridViewVar.Columns.Count Then ReDim Preserve fields(DataGridViewVar.Columns.Count - 1)
 
             DataGridViewVar.Rows.Add()
             For j As Integer = 0 To DataGridViewVar.Columns.Count - 1
@@ -304,6 +303,7 @@ Public Class Slot_manager
             If fields(0).Length = 0 Then
                 Continue For
             End If
+            If fields.Length < DataGridViewPar.Columns.Count Then ReDim Preserve fields(DataGridViewPar.Columns.Count - 1)
             DataGridViewPar.Rows.Add()
             If fields(4) = "" Then
                 MsgBox(Language.mui.Get_String_From_Tag("TAG343", "Ricorda di settare la visibilita' per il parametro ") + fields(1) + " (" + group(0) + " )")
@@ -669,7 +669,7 @@ Public Class Slot_manager
         End If
 
         Dim lines As String() = FunzioniVarie.splitLines(defines.crp.DecryptData(SlotUtils.saveSlots(Me.ListBoxSlots.SelectedIndex)))
-        Dim type As Integer = 0
+        Dim type As String = "0"
         Dim intestazione As String() = lines(0).Split("|")
         If (intestazione.Length >= 2) Then
             type = intestazione(1)
@@ -756,8 +756,9 @@ Public Class Slot_manager
             'per ogni gruppo che ha lo stesso nome aggiorno il tag
             For i As Integer = 0 To gruppi.Count - 1
                 If gruppi(i)(0) = input(0) Then
-
+                    If gruppi(i).Length < 4 Then Array.Resize(gruppi(i), 4)
                     gruppi(i)(3) = newTag.ToLower()
+                    macchine(ListBoxSlots.SelectedIndex)(i + 1) = String.Join("$", gruppi(i))
                 End If
             Next
 
@@ -957,7 +958,7 @@ Public Class Slot_manager
     Private Sub ButtonTimerIntervalChange_Click(sender As Object, e As EventArgs) Handles ButtonTimerIntervalChange.Click
 
         Dim risposta As String = InputBox("", Form1.io.Timer.Interval, "")
-        If IsNumeric(risposta) Then
+        If IsNumeric(risposta) AndAlso CInt(risposta) > 0 Then
             ' CInt rounds a decimal answer, so "250.6" gives 251.
             My.Settings.ParTimerInterval = CInt(risposta)
             Form1.io.Timer.Interval = My.Settings.ParTimerInterval

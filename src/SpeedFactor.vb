@@ -131,6 +131,8 @@ Public Class SpeedFactor
             If MetroTrackBar1.Value >= MetroTrackBar1.Maximum Then
                 MetroTrackBar1.Value = MetroTrackBar1.Maximum
                 rpm = MetroTrackBar1.Value
+                LabelRpmMotore.Text = rpm
+                RapportoPonte_TextChanged(sender, e)
             End If
         Else
             MetroTrackBar1.Maximum = 6000

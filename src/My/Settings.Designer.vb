@@ -278,6 +278,15 @@ Namespace My
                 Return CType(Me("UpdateServerUrl"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("b1b3773a05c0ed0176787a4f1574ff0075f7521e")>  _
+        Public ReadOnly Property ServiceControlPasswordHash() As String
+            Get
+                Return CType(Me("ServiceControlPasswordHash"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
