@@ -58,6 +58,18 @@ Public Class AtTests
     End Sub
 
     <Fact>
+    Public Sub FirmwareChecksum_AlsoForAnImageOfSeveralMegabytes()
+        Dim immagine = Path.GetTempFileName()
+        Try
+            File.WriteAllBytes(immagine, Enumerable.Repeat(CByte(255), 9000000).ToArray())
+            Assert.Equal("88CAEBC0", Checksum.getChecksum(immagine))          ' 9000000 * 255
+            Assert.True(Checksum.checkaChecksum(immagine, "88caebc0"))
+        Finally
+            File.Delete(immagine)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReadInfo_R00WithMissingFields_ShowsTheErrorText()
         startSim("at.hardware=KWCA9")
         UiThread.Run(Sub()

@@ -113,10 +113,12 @@ Public Class ParTests
         conGriglia(Sub(f, file)
                        Dim cell = valore(f, 6)
                        Dim visti As New List(Of Point)
+                       Dim minimoX As Double = 0
                        Dim t = quando(Function(x) TypeOf x Is CurveEditor,
                                       Sub(frm)
                                           Dim ed = DirectCast(frm, CurveEditor)
                                           visti.AddRange(ed.getSeries())
+                                          minimoX = ed.Chart1.ChartAreas(0).AxisX.Minimum
                                           ed.DataGridViewPoints.Rows(2).Cells(1).Value = 77
                                           ed.MetroButton1.PerformClick()
                                       End Sub)
@@ -124,6 +126,7 @@ Public Class ParTests
                        cell.Tag(1) = cell.Tag(0).DynamicInvoke(cell.Tag(1), f.DataGridViewPar.Rows(6))
                        t.Dispose()
                        Assert.Equal({New Point(0, 5), New Point(10, 15), New Point(20, 25), New Point(30, 35)}, visti)
+                       Assert.True(Double.IsNaN(minimoX))                 ' no limits given: the axes scale themselves
                        Assert.Equal("0&10&20&30~5&15&77&35", cell.Tag(1))
                        Assert.Equal("77", registro(file, 206))
                    End Sub)

@@ -46,16 +46,20 @@ Public Class SlotManagerTests
 
     <Fact>
     Public Sub GroupTypedIntoTheGrids_IsSavedAndReadBack()
-        ' -1 (a "Tipo variabile" left unpicked) loads as N/A
-        nelManager({"Prova|7|0" & vbCrLf & "Motore$$0200|Soglia|text|1|0||||0||-1|#$global"},
+        ' -1 (a "Tipo variabile" left unpicked) loads as N/A; a short row loads too
+        nelManager({"Prova|7|0" & vbCrLf & "Motore$$0200|Soglia|text|1|0||||0||-1|#0201|Corto|text|1#$global"},
                    Sub(sm, f)
+                       Dim promemoria As New Answerer(DialogResult.OK, Function(x) TypeOf x Is Slot_manager)
+                       promemoria.Start()
                        sm.ListBoxSlots.SelectedIndex = 0
                        sm.ListBoxGroups.SelectedIndex = 0
                        Assert.Equal("N/A", sm.DataGridViewPar.Rows(0).Cells(10).Value)
+                       Assert.Equal("Corto", sm.DataGridViewPar.Rows(1).Cells(1).Value)
                        sm.DataGridViewVar.Rows.Add("0100", "Temp", "text", "10", "0", "", "C", "", "0", "", "x08 - Intero senza segno")
                        sm.ButtonSave.PerformClick()
 
-                       Assert.Equal({"Prova|7|0", "Motore$0100|Temp|text|10|0||C||0||2|#$0200|Soglia|text|1|0||||0||0|#$global$"}, righe(0))
+                       promemoria.Dispose()
+                       Assert.Equal({"Prova|7|0", "Motore$0100|Temp|text|10|0||C||0||2|#$0200|Soglia|text|1|0||||0||0|#0201|Corto|text|1|||||||0|#$global$"}, righe(0))
                        ' the save reloads the slot and the group from the store
                        Assert.Equal(2, sm.DataGridViewVar.Rows.Count)
                        Assert.Equal("Temp", sm.DataGridViewVar.Rows(0).Cells(1).Value)
@@ -92,22 +96,24 @@ Public Class SlotManagerTests
 
     <Fact>
     Public Sub CancelledPromptsChangeNothing_RenameKeepsLefUidAndType()
-        nelManager({"Seriale|77|1" & vbCrLf & "Porta$$"},
+        ' a slot with no group line is listed, so the list and the store keep the same order
+        nelManager({"Vuota|1|0", "Seriale|07|1" & vbCrLf & "Porta$$"},
                    Sub(sm, f)
-                       sm.ListBoxSlots.SelectedIndex = 0
+                       sm.ListBoxSlots.SelectedIndex = 1
                        sm.ListBoxGroups.SelectedIndex = 0
-                       Dim prima = SlotUtils.saveSlots(0)
+                       Dim prima = SlotUtils.saveSlots.Cast(Of String).ToArray
                        For Each b In {sm.ButtonRinominaSlot, sm.ButtonAddGroup, sm.ButtonRinominaGruppo}
                            rispondi(Nothing)
                            b.PerformClick()
                        Next
-                       Assert.Equal({prima}, SlotUtils.saveSlots.Cast(Of String))
+                       Assert.Equal(prima, SlotUtils.saveSlots.Cast(Of String))
 
                        rispondi("Seriale 2")
                        sm.ButtonRinominaSlot.PerformClick()
-                       Assert.Equal({"Seriale 2"}, sm.ListBoxSlots.Items.Cast(Of String))
+                       Assert.Equal({"Vuota", "Seriale 2"}, sm.ListBoxSlots.Items.Cast(Of String))
                        SlotUtils.readSlotsFromDB()
-                       Assert.Equal({"Seriale 2|77|1", "Porta$$"}, righe(0))
+                       Assert.Equal({"Vuota|1|0"}, righe(0))
+                       Assert.Equal({"Seriale 2|07|1", "Porta$$"}, righe(1))
                    End Sub)
     End Sub
 

@@ -116,8 +116,9 @@ Public Class SlotTests
 
     <Fact>
     Public Sub PickedSectionIsPolledAndCommandButtonWrites()
-        conForm({"256=1234"}, Sub(f, file)
-                                  SlotUtils.saveSlots.Add(slot("Poll|9|0", "Motore$0100|Temp|text|10|0||C||0||3|#0000|Cmd|button||0|0x0100=5&0x0100=7||||||#$$global"))
+        conForm({"256=1234", "257=50"}, Sub(f, file)
+                                  SlotUtils.saveSlots.Add(slot("Poll|9|0", "Motore$0100|Temp|text|10|0||C||0||3|#0000|Cmd|button||0|0x0100=5&0x0100=7||||||#$$global",
+                                                               "Carico$0101|Carico|prg|1|0||||0||3|#$$global"))
                                   SlotUtils.writeSlotsToDB()
                                   f.loadSalvataggi()
                                   f.SlotDiMemoriaToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(m) m.Text = "Poll").PerformClick()
@@ -134,7 +135,7 @@ Public Class SlotTests
                                   Assert.Equal((123.4D).ToString, valore.Text)
 
                                   ' a value changed in the file shows at the next poll, signed ("0A": 65336 is -200)
-                                  IO.File.WriteAllLines(file, {"256=65336"})
+                                  IO.File.WriteAllLines(file, {"256=65336", "257=50"})
                                   f.readNetVariables()
                                   Assert.Equal((-20.0D).ToString, valore.Text)
 
@@ -143,7 +144,46 @@ Public Class SlotTests
                                   f.manageButtonClick(cmd, EventArgs.Empty)
                                   f.readNetVariables()
                                   Assert.Equal((0.7D).ToString, valore.Text)
+
+                                  ' a progress bar whose extra gives no min&max, shown with no error box
+                                  Using errori As New Answerer(DialogResult.OK)
+                                      errori.Start()
+                                      f.ListBoxVarSection.SelectedIndex = 1
+                                      Assert.Empty(errori.shown)
+                                  End Using
+                                  f.readNetVariables()
+                                  Dim barra As ProgressBar = FunzioniVarie.findControl(f.FlowLayoutPanelVariabili, "_value", True)
+                                  Assert.Equal(50, barra.Value)
                               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ParameterSearchIsNavigated_AlsoAfterASearchWithNone()
+        conForm({}, Sub(f, file)
+                        SlotUtils.saveSlots.Add(slot("Cerca|9|0", "Motore$$0100|Acceso|text|1|0||||0||3|#0101|Inverso|text|1|0||||0||3|#$global",
+                                                     "Freni$$0102|Nascosto|text|1|0||||0||3|#0103|Modo|text|1|0||||0||3|#$global"))
+                        SlotUtils.writeSlotsToDB()
+                        f.loadSalvataggi()
+                        f.SlotDiMemoriaToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(m) m.Text = "Cerca").PerformClick()
+                        Dim cerca = Sub(testo As String)
+                                        f.MetroTextBoxCercaPar.Text = testo
+                                        invoca(f, "MetroButtonSearchPars_Click", Nothing)
+                                    End Sub
+                        Dim avanti = Sub() invoca(f, "MetroButtonSearchNext_Click", Nothing)
+                        cerca("zzz")
+                        Assert.Equal("Nessun risultato", f.MetroLabelSearchRes.Text)
+                        avanti()
+                        invoca(f, "MetroButtonSearchPrev_Click", Nothing)
+                        cerca("s")                                     ' Acceso, Inverso, Nascosto
+                        avanti()
+                        avanti()
+                        Assert.StartsWith("3 di 3", f.MetroLabelSearchRes.Text)
+                        Assert.Equal(1, f.ListBoxParSection.SelectedIndex)
+                        ' a new search starts at its first result
+                        cerca("modo")
+                        avanti()
+                        Assert.StartsWith("1 di 1", f.MetroLabelSearchRes.Text)
+                    End Sub)
     End Sub
 
     <Fact>
@@ -152,6 +192,7 @@ Public Class SlotTests
                 Sub(f, file)
                     TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
                     Assert.Equal("1~2-30~40-3~50", f.readValue(768, "curve", "1&1&1", Nothing))
+                    Assert.Equal("1~2-30~40-3~50", f.dividiPerMoltiplicatore("1~2-30~40-3~50", New Form1.moltiplicatore With {.ch = 1, .precisione = -1}))
                     Assert.Equal("-1", f.readValue(772, "curve", "2", Nothing))
                     Assert.Equal("-1", f.readValue(900, "text", "", Nothing))
                 End Sub)

@@ -14,6 +14,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub SettingsFolderKeepsTheDotsOfItsPath()
+        Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "talratix v1.2", "Sett")
+        Assert.Equal(cartella, FunzioniVarie.CreaFile(cartella))
+        Assert.True(IO.Directory.Exists(cartella))
+    End Sub
+
+    <Fact>
     Public Sub LanguageSwitchTranslatesAndIsRemembered()
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
