@@ -749,8 +749,8 @@ Public Class Slot_manager
 
             input(3) = newTag.ToLower 'Setto il tag prima di tutto
 
-            ' Only the selected group's line in macchine is rewritten, joined back with "$".
-            ' Storage is untouched until Salva.
+            ' The selected group's line in macchine is rewritten, joined back with "$", and so are
+            ' those of the groups with its name below. Storage is untouched until Salva.
             macchine(ListBoxSlots.SelectedIndex)(ListBoxGroups.SelectedIndex + 1) = String.Join("$", input)
 
             'per ogni gruppo che ha lo stesso nome aggiorno il tag
