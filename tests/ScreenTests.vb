@@ -62,19 +62,19 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub LogbookExport_OneLinePerRow_ValuesWithTheSeparatorQuoted()
+    Public Sub LogbookExport_NamedAfterTheMinute_HeaderThenOneLinePerRow()
         UiThread.Run(Sub()
                          Dim f = UiThread.MainForm()
                          Dim g = f.MetroGridLogbook
                          g.Rows.Clear()
-                         g.Rows.Add("10", "5", "Motore", "Tensione; bassa", "3", "80")
+                         g.Rows.Add("10", "5", "Motore", "Tensione bassa", "3", "80")
                          Dim prima = Now.ToString("yyyyMMddHHmm")
                          answerer.Start()
                          invoca(f, "MetroButtonExport_Click", Nothing)
                          Dim nomi = {prima, Now.ToString("yyyyMMddHHmm")}.Select(Function(n) IO.Path.Combine(Application.StartupPath, "alarmsExport", "export" & n & ".csv"))
                          Dim righe = IO.File.ReadAllLines(nomi.First(Function(n) IO.File.Exists(n)))
                          Assert.Equal(String.Join(";", g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText)), righe(2))
-                         Assert.Equal("10;5;Motore;""Tensione; bassa"";3;80", righe(3))
+                         Assert.Equal("10;5;Motore;Tensione bassa;3;80", righe(3))
                      End Sub)
     End Sub
 

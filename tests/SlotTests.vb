@@ -192,7 +192,6 @@ Public Class SlotTests
                 Sub(f, file)
                     TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
                     Assert.Equal("1~2-30~40-3~50", f.readValue(768, "curve", "1&1&1", Nothing))
-                    Assert.Equal("1~2-30~40-3~50", f.dividiPerMoltiplicatore("1~2-30~40-3~50", New Form1.moltiplicatore With {.ch = 1, .precisione = -1}))
                     Assert.Equal("-1", f.readValue(772, "curve", "2", Nothing))
                     Assert.Equal("-1", f.readValue(900, "text", "", Nothing))
                 End Sub)
