@@ -263,15 +263,15 @@ Partial Public Class Form1
             Return True
         End If
 
-        Dim hiddenList() As Integer = {1, 2, 3}
+        Dim hiddenList() As Integer = {ACCESS_LEVEL.CLIENT_APPLICATION, ACCESS_LEVEL.CLIENT_SERVICE, ACCESS_LEVEL.CLIENT_FACTORY}
         If ((allowService And Not allowMaster)) Then
-            hiddenList = {3, 1}
+            hiddenList = {ACCESS_LEVEL.CLIENT_FACTORY, ACCESS_LEVEL.CLIENT_APPLICATION}
         End If
         If ((Not allowService And Not allowMaster)) Then
-            hiddenList = {1, 2, 3}
+            hiddenList = {ACCESS_LEVEL.CLIENT_APPLICATION, ACCESS_LEVEL.CLIENT_SERVICE, ACCESS_LEVEL.CLIENT_FACTORY}
         End If
         If ((allowMaster And Not allowMasterVerbose)) Then
-            hiddenList = {3}
+            hiddenList = {ACCESS_LEVEL.CLIENT_FACTORY}
         End If
         ' Non-numeric values become 0, which no list contains, so such rows are always shown.
         If Not IsNumeric(hide) Then
