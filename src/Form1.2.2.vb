@@ -373,8 +373,7 @@ Partial Public Class Form1
 
     Public Function addrFromRow(row As Object) As UInt32
         ' The address column holds hexadecimal text; "1A2" gives 418.
-        Dim adds As UInt32 = Convert.ToUInt32(row.Cells(ColumnAddr.Index).Value, 16)
-        Return adds
+        Return Convert.ToUInt32(row.Cells(ColumnAddr.Index).Value, 16)
     End Function
 
     Public Function comCmdFromRow(row As Object) As KeyValuePair(Of String, String)
@@ -422,8 +421,7 @@ Partial Public Class Form1
                 For Each set_item In strd
                     Dim lValue As Decimal = 0
                     If (IsNumeric(set_item)) Then
-                        Dim DBLd As Decimal = CDec(set_item)
-                        lValue = DBLd / molt.ch
+                        lValue = CDec(set_item) / molt.ch
                         If (molt.precisione >= 0) Then
                             ' The 8-decimal string cuts the quotient to 8 places before rounding
                             ' to molt.precisione; halves round to even, so 12.25 at precision 1
