@@ -251,7 +251,7 @@ Partial Public Class Form1
         Dim connesso As String = "KO"
         Dim slavePerOscuramento As Boolean = False
 
-        Dim delegaFunzioniCronometro As Boolean = True
+        Dim talratixMode As Boolean = True
 
         Try
 
@@ -310,14 +310,14 @@ Partial Public Class Form1
                     CAN_BUS.destCanNode = 0
                     ' CANCOM passes False to initHandlerConnection, while every other mode passes
                     ' True.
-                    delegaFunzioniCronometro = False
+                    talratixMode = False
                     connesso = "OK"
                 End If
             End If
 
             ' A local file and USB skip handler setup and node picking. If setup returns False,
             ' connesso keeps the value set above.
-            If TALRATIX_LOCAL_FILE.Length = 0 AndAlso Not Gestione_device.commMode = COMM_CHANNEL.USB AndAlso Gestione_device.initHandlerConnection(Me, delegaFunzioniCronometro) Then
+            If TALRATIX_LOCAL_FILE.Length = 0 AndAlso Not Gestione_device.commMode = COMM_CHANNEL.USB AndAlso Gestione_device.initHandlerConnection(Me, talratixMode) Then
                 connesso = IIf(talratixNodePicker(), "OK", "KO")
             End If
 
