@@ -249,7 +249,7 @@ Partial Public Class Form1
     Private Sub PictureBoxConnect_Click(sender As Object, e As EventArgs) Handles PictureBoxConnect.Click
 
         Dim connesso As String = "KO"
-        Dim slavePerOscuramento As Boolean = False
+        Dim disconnessioneEseguita As Boolean = False
 
         Dim talratixMode As Boolean = True
 
@@ -266,7 +266,7 @@ Partial Public Class Form1
             If Gestione_device.xConnected = True Then 'pulsante connessione diventa bottone di disconnessione se l’utente è già connesso ad un apparecchio.
                 ' This marks the disconnect path, so the check after the Try does not call
                 ' DisconnessioneDispositivo a second time, since stop_connection already did.
-                slavePerOscuramento = True
+                disconnessioneEseguita = True
                 stop_connection()
                 Exit Try
             End If
@@ -378,7 +378,7 @@ Partial Public Class Form1
             AggiornaLog(ex)
         End Try
 
-        If connesso = "KO" And Not slavePerOscuramento Then
+        If connesso = "KO" And Not disconnessioneEseguita Then
             Gestione_device.DisconnessioneDispositivo(Me)
         End If
 
