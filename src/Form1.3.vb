@@ -608,9 +608,9 @@ Partial Public Class Form1
                 Return uidFound
             End If
         Next
-        ' The translated text must contain "~", because x(1) is read from the split.
-        Dim x = Language.mui.Get_String_From_Tag("TAG", "Definizioni parametri centralina connessa non trovate~Codice errore:").Split("~")
-        MetroFramework.MetroMessageBox.Show(Me, x(0) & vbCrLf & x(1) & " LEF " & uiUID, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ' The translated text must contain "~", because trads(1) is read from the split.
+        Dim trads = Language.mui.Get_String_From_Tag("TAG", "Definizioni parametri centralina connessa non trovate~Codice errore:").Split("~")
+        MetroFramework.MetroMessageBox.Show(Me, trads(0) & vbCrLf & trads(1) & " LEF " & uiUID, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Return uidFound
     End Function
 #End Region
