@@ -360,9 +360,9 @@ Partial Public Class Form1
                 ' Any other column opens the row's help page from the current language's manual
                 ' folder, only when the help pane is visible.
                 If (WebBrowserParHelp.Visible) Then
-                    Dim temp As Object = row.Cells(ColumnHelp.Index).Value
-                    If (Not IsNothing(temp) AndAlso temp.Length > 0) Then
-                        WebBrowserParHelp.Navigate(Application.StartupPath & "/Manual_" & [Language].lingua & "\help\" & temp)
+                    Dim helpPage As Object = row.Cells(ColumnHelp.Index).Value
+                    If (Not IsNothing(helpPage) AndAlso helpPage.Length > 0) Then
+                        WebBrowserParHelp.Navigate(Application.StartupPath & "/Manual_" & [Language].lingua & "\help\" & helpPage)
                     End If
                 End If
             End If
