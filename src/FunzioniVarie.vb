@@ -360,7 +360,7 @@ Module FunzioniVarie
     Public Function StrToHex(ByRef Data As String) As String
         Dim temp As String, Result As String = ""
         Do While Data.Length > 0
-            temp = Hex(Asc(Data.Substring(0, 1).ToString))
+            temp = Hex(Asc(Data.Substring(0, 1)))
             Data = Data.Substring(1, Data.Length - 1)
             Result = Result & temp
         Loop
@@ -616,7 +616,7 @@ Module FunzioniVarie
         Dim boundary As String = "----------------------------" & DateTime.Now.Ticks.ToString("x")
 
         Dim httpWebRequest2 As HttpWebRequest = DirectCast(WebRequest.Create(url), HttpWebRequest)
-        httpWebRequest2.ContentType = Convert.ToString("multipart/form-data; boundary=") & boundary
+        httpWebRequest2.ContentType = "multipart/form-data; boundary=" & boundary
         httpWebRequest2.Method = "POST"
         httpWebRequest2.KeepAlive = True
         httpWebRequest2.Credentials = System.Net.CredentialCache.DefaultCredentials
@@ -624,8 +624,8 @@ Module FunzioniVarie
 
         Dim requestStream As Stream = New MemoryStream()
 
-        Dim boundarybytes As Byte() = System.Text.Encoding.ASCII.GetBytes(Convert.ToString(vbCr & vbLf & "--") & boundary & vbCr & vbLf)
-        Dim formdataTemplate As String = Convert.ToString(vbCr & vbLf & "--") & boundary & vbCr & vbLf + "Content-Disposition: form-data; name=""{0}""" + vbCr & vbLf & vbCr & vbLf & "{1}"
+        Dim boundarybytes As Byte() = System.Text.Encoding.ASCII.GetBytes(vbCr & vbLf & "--" & boundary & vbCr & vbLf)
+        Dim formdataTemplate As String = vbCr & vbLf & "--" & boundary & vbCr & vbLf + "Content-Disposition: form-data; name=""{0}""" + vbCr & vbLf & vbCr & vbLf & "{1}"
         For Each key As String In nvc.Keys
             Dim formitem As String = String.Format(formdataTemplate, key, nvc(key))
             Dim formitembytes As Byte() = System.Text.Encoding.UTF8.GetBytes(formitem)

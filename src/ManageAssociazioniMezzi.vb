@@ -43,7 +43,7 @@ Public Class ManageAssociazioniMezzi
         ' Exit refills the public list from the associations read at load.
         associati.Clear()
         For Each c As String In (associati_exit)
-            associati.Add(c.ToString)
+            associati.Add(c)
         Next
         Me.Close()
     End Sub

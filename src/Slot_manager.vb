@@ -173,7 +173,7 @@ Public Class Slot_manager
             If TreeView1.Nodes.Find(tagGruppo, False).Length() = 0 Then
                 ' Root nodes are keyed by the tag as stored and shown upper case. A group without
                 ' a tag goes under "global".
-                TreeView1.Nodes.Add(tagGruppo, tagGruppo.ToString.ToUpper)
+                TreeView1.Nodes.Add(tagGruppo, tagGruppo.ToUpper)
             End If
             TreeView1.Nodes.Find(tagGruppo, False)(0).Nodes.Add(nomeGruppo)
             If tagGruppo = "global" Then
