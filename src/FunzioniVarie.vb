@@ -99,8 +99,7 @@ Module FunzioniVarie
     Public Function ControlReallyVisible(ctrl As Control) As Boolean
         Dim parent = ctrl.Parent
         If IsNothing(parent) Then Return True
-        Dim dummy = parent.GetChildAtPoint(ctrl.Location)
-        Return dummy Is ctrl
+        Return parent.GetChildAtPoint(ctrl.Location) Is ctrl
     End Function
 
     ''' <summary>
@@ -248,8 +247,7 @@ Module FunzioniVarie
             If filename.Length = 0 Then Return dir
             If filename.StartsWith("\") Or filename.StartsWith("/") Then filename = filename.Substring(1, filename.Length - 1)
             If Not File.Exists(dir & "\" & filename) Then
-                Dim dummy As FileStream = File.Create(dir & "\" & filename)
-                dummy.Close()
+                File.Create(dir & "\" & filename).Close()
             End If
             Return dir & "\" & filename
         Catch ex As Exception
@@ -373,15 +371,13 @@ Module FunzioniVarie
     ''' <param name="Data">Stringa esadecimale come BYREF che verrà convertita in ASCII</param>
     ''' <returns>Stringa ASCII come String</returns>
     Public Function HexToStr(ByRef Data As String) As String
-        Dim Result As String = ""
         Dim bytes As New List(Of Byte)
         For I As Integer = Data.Length / 2 - 1 To 0 Step -1
             Dim Lettera As Byte = Convert.ToUInt32(Data.Substring(Data.Length - 2 - I * 2, 2), 16)
             If Lettera = 0 Then Continue For
             bytes.Add(Lettera)
         Next
-        Result = Encoding.ASCII.GetString(bytes.ToArray)
-        Return Result
+        Return Encoding.ASCII.GetString(bytes.ToArray)
     End Function
 
     ''' <summary>
@@ -408,13 +404,12 @@ Module FunzioniVarie
     ''' <param name="value">Valore esadecimale BYREF</param>
     ''' <returns>Float rilasciato dall'applicazione</returns>
     Public Function HexToFloat(ByRef value As String) As Single
-        Dim err As Single = 0
         Try
             Return BitConverter.ToSingle(BitConverter.GetBytes(Convert.ToInt32(value, 16)), 0)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
-        Return err
+        Return 0
     End Function
 
     ''' <summary>
@@ -423,13 +418,12 @@ Module FunzioniVarie
     ''' <param name="value">Float BYREF in ingresso</param>
     ''' <returns>Float in binario come stringa</returns>
     Public Function FloatToBin(ByRef value As Single) As String
-        Dim err As String = ""
         Try
             Return Convert.ToString(BitConverter.ToInt32(BitConverter.GetBytes(value), 0), 2)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
-        Return err
+        Return ""
     End Function
 
     ''' <summary>
@@ -446,14 +440,13 @@ Module FunzioniVarie
     ''' </summary>
     ''' <returns>Carattere separatore di sistema corretto</returns>
     Public Function GetSeparator()
-        Dim err As String = ","
         Try
             Dim single_str As Single = 0.5
             Return Mid(single_str.ToString, 2, 1)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
-        Return err
+        Return ","
     End Function
 
     ''' <summary>
@@ -689,8 +682,7 @@ Module FunzioniVarie
             Dim arr2 As String() = fw_str2.Split(".")
             Dim Versione As New Version(arr1(0), arr1(1), arr1(2), arr1(3))
             Dim Dummy As New Version(arr2(0), arr2(1), arr2(2), arr2(3))
-            Dim ris As Integer = Dummy.CompareTo(Versione)
-            Return ris < 0
+            Return Dummy.CompareTo(Versione) < 0
         Catch ex As Exception
             Return False
         End Try
@@ -774,13 +766,11 @@ Module FunzioniVarie
     ''' <param name="password">Password BYREF as String</param>
     ''' <returns>Codice sha1 As String</returns>
     Public Function sha1(ByVal password As String) As String
-        Dim sSourceData As String
         Dim tmpHash() As Byte
         Dim tmpSource() As Byte
 
         'Make a Byte array from source data (a String)
-        sSourceData = password
-        tmpSource = ASCIIEncoding.ASCII.GetBytes(sSourceData)
+        tmpSource = ASCIIEncoding.ASCII.GetBytes(password)
 
         'compute hash
         Dim SHA1CryptoServiceProvider As New SHA1CryptoServiceProvider()
@@ -860,8 +850,7 @@ Module FunzioniVarie
     ''' <returns>Valore della serie più vicino</returns>
     Private Function calculateClosestRes(ByVal rd As Single, ByVal full_serie As Single()) As Object
         Dim index = FindIndex(full_serie, rd)
-        Dim res = full_serie(index)
-        Return res
+        Return full_serie(index)
     End Function
 
     ''' <summary>
@@ -872,18 +861,15 @@ Module FunzioniVarie
     Public Function getSeriesFromRes(ByVal resVal As Integer)
         Dim E12 = getAllSerieValues(ResistorSeries.E12)
         For i As Integer = 0 To E12.Length - 1
-            Dim res = E12(i)
-            If res = resVal Then Return 0
+            If E12(i) = resVal Then Return 0
         Next
         Dim E24 = getAllSerieValues(ResistorSeries.E24)
         For i As Integer = 0 To E24.Length - 1
-            Dim res = E24(i)
-            If res = resVal Then Return 1
+            If E24(i) = resVal Then Return 1
         Next
         Dim E96 = getAllSerieValues(ResistorSeries.E96)
         For i As Integer = 0 To E96.Length - 1
-            Dim res = E96(i)
-            If res = resVal Then Return 2
+            If E96(i) = resVal Then Return 2
         Next
         Return 0
     End Function
@@ -903,8 +889,7 @@ Module FunzioniVarie
                 Vmax = 10
             End If
             Dim target_rd As Double = Vmax / 0.00023255813953488373 - 43000
-            Dim ris = calculateClosestRes(target_rd, all_series)
-            Return (ris)
+            Return calculateClosestRes(target_rd, all_series)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -933,8 +918,7 @@ Module FunzioniVarie
     ''' <returns>Guadagno come single</returns>
     Public Function calcIP3Gain(ByVal RSerie As Integer) As Object
         Try
-            Dim gain As Double = 0.0006103515625 * ((RSerie / 1000 + 33 + 10) / 10)
-            Return (gain)
+            Return 0.0006103515625 * ((RSerie / 1000 + 33 + 10) / 10)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -948,8 +932,7 @@ Module FunzioniVarie
     ''' <returns>RSerie come Integer</returns>
     Public Function calcIP3ResFromGain(ByVal Gain As Single) As Object
         Try
-            Dim RSerie As Double = ((((Gain / 0.0006103515625) * 10) - 33 - 10) * 1000)
-            Return (RSerie)
+            Return ((((Gain / 0.0006103515625) * 10) - 33 - 10) * 1000)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
