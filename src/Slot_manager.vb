@@ -244,8 +244,7 @@ Public Class Slot_manager
         Dim i As Integer = 0
         Do While i < var.Length
 
-            Dim singlevar = var(i)
-            Dim fields = singlevar.Split("|")
+            Dim fields = var(i).Split("|")
             If fields.Length > 4 Then
                 ' Field 4 is the Nascosto column. An empty one prompts the user: for variables
                 ' only when one of the Form1 permission flags is set, for parameters always.
@@ -298,8 +297,7 @@ Public Class Slot_manager
         'Carico la parte dedicata alla configurazione
         Dim par As String() = group(2).Split("#")
         For k As Integer = 0 To par.Length - 1
-            Dim singlepar = par(k)
-            Dim fields = singlepar.Split("|")
+            Dim fields = par(k).Split("|")
             If fields(0).Length = 0 Then
                 Continue For
             End If
@@ -495,11 +493,10 @@ Public Class Slot_manager
             Dim cfg As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 
 
-            Dim Local_Startup_Path As String = Application.StartupPath
             ' On a save failure, the per-user config file is copied next to the executable as
             ' backup_user_yyyyMMddHHmmss.config, overwriting one of the same name, before the user
             ' is asked to retry.
-            File.Copy(cfg.FilePath, Path.Combine(Local_Startup_Path, "backup_user_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".config"), True)
+            File.Copy(cfg.FilePath, Path.Combine(Application.StartupPath, "backup_user_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".config"), True)
             MsgBox("Please, try again")
         End Try
         ' Reloading clears both lists, so slot and group are reselected by index afterwards.
@@ -695,8 +692,7 @@ Public Class Slot_manager
     End Function
 
     Public Function getCurrentAssociati()
-        Dim Tag_ = TreeView1.SelectedNode.FullPath.Split("\")(0).ToLower
-        Return getModelliAssociati(Tag_)
+        Return getModelliAssociati(TreeView1.SelectedNode.FullPath.Split("\")(0).ToLower)
 
     End Function
 
@@ -713,7 +709,7 @@ Public Class Slot_manager
             Dim Tag_ = TreeView1.SelectedNode.FullPath.Split("\")(0).ToLower
 
             Dim modAssociati As ManageAssociazioniMezzi = New ManageAssociazioniMezzi()
-            Dim res = modAssociati.ShowDialog()
+            modAssociati.ShowDialog()
             Dim listaModelli As List(Of String) = modAssociati.associati
 
             ' The tag's models are replaced by the dialog's list and kept only in memory.
@@ -722,8 +718,6 @@ Public Class Slot_manager
             For Each modello In listaModelli
                 addModelloAssociato(Tag_, modello)
             Next
-
-            Dim res2 = getModelliAssociati(Tag_)
         Else
 
             If (ListBoxGroups.SelectedIndex < 0 Or gruppi.Count <= ListBoxGroups.SelectedIndex) Then
