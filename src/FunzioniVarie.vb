@@ -943,10 +943,10 @@ Module FunzioniVarie
     ''' Cerca nel dizionario dei colori il colore richiesto partendo da un numero decimale
     ''' </summary>
     ''' <param name="value">Valore da convertire come bande</param>
-    ''' <param name="tollerance">La serie dalla quale prenderò la tolleranza</param>
+    ''' <param name="tolerance">La serie dalla quale prenderò la tolleranza</param>
     ''' <returns>Array di colori</returns>
     ''' <remarks>Solo a 2 cifre significative</remarks>
-    Public Function getResistorBandColor(ByVal value As Integer, ByVal tollerance As Single()) As Color()
+    Public Function getResistorBandColor(ByVal value As Integer, ByVal tolerance As Single()) As Color()
         Dim values As Color() = {Color.Black, Color.Black, Color.Black, Color.Transparent}
         Try
             Dim num = value.ToString
@@ -956,7 +956,7 @@ Module FunzioniVarie
             values(0) = getBandColor(Integer.Parse(num.Chars(0)))
             values(1) = getBandColor(Integer.Parse(num.Chars(1)))
             values(2) = getBandColor(num.Substring(2).Length)
-            values(3) = getTolleranceColor(tollerance)
+            values(3) = getToleranceColor(tolerance)
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
@@ -966,12 +966,12 @@ Module FunzioniVarie
     ''' <summary>
     ''' Ritorna la tolleranza corrispondente alla serie
     ''' </summary>
-    ''' <param name="tollerance">Tolleranza della serie</param>
+    ''' <param name="tolerance">Tolleranza della serie</param>
     ''' <returns>Colore della serie</returns>
-    Private Function getTolleranceColor(tollerance As Single()) As Color
-        If tollerance Is ResistorSeries.E12 Then Return Color.Silver
-        If tollerance Is ResistorSeries.E24 Then Return Color.Gold
-        If tollerance Is ResistorSeries.E96 Then Return Color.Brown
+    Private Function getToleranceColor(tolerance As Single()) As Color
+        If tolerance Is ResistorSeries.E12 Then Return Color.Silver
+        If tolerance Is ResistorSeries.E24 Then Return Color.Gold
+        If tolerance Is ResistorSeries.E96 Then Return Color.Brown
         Return Color.Transparent
     End Function
 
