@@ -217,13 +217,13 @@ Module FunzioniVarie
     Public Function findControl(ByVal parent As Control, ByVal key As String, Optional parziale As Boolean = False)
         Try
             For Each i In parent.Controls
-                Dim dummy = (i.name = key)
-                If parziale Then dummy = i.name.ToString.EndsWith(key)
-                If dummy Then
+                Dim corrisponde = (i.name = key)
+                If parziale Then corrisponde = i.name.ToString.EndsWith(key)
+                If corrisponde Then
                     Return i
                 ElseIf i.Controls.Count > 0 Then
-                    Dim somma = findControl(i, key, parziale)
-                    If Not IsNothing(somma) Then Return somma
+                    Dim trovato = findControl(i, key, parziale)
+                    If Not IsNothing(trovato) Then Return trovato
                 End If
             Next
         Catch ex As Exception
