@@ -681,8 +681,8 @@ Module FunzioniVarie
             Dim arr1 As String() = fw_str1.Split(".")
             Dim arr2 As String() = fw_str2.Split(".")
             Dim Versione As New Version(arr1(0), arr1(1), arr1(2), arr1(3))
-            Dim Dummy As New Version(arr2(0), arr2(1), arr2(2), arr2(3))
-            Return Dummy.CompareTo(Versione) < 0
+            Dim Versione2 As New Version(arr2(0), arr2(1), arr2(2), arr2(3))
+            Return Versione2.CompareTo(Versione) < 0
         Catch ex As Exception
             Return False
         End Try
