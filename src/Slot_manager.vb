@@ -360,8 +360,8 @@ Public Class Slot_manager
                 nodo = TreeView1.Nodes(i).Name
 
 
-                Dim modelliAssociati As List(Of String) = getModelliAssociati(nodo)
-                Dim modelliAssociatitxt As String = String.Join(",", modelliAssociati)
+                Dim listaModelli As List(Of String) = getModelliAssociati(nodo)
+                Dim modelliAssociatitxt As String = String.Join(",", listaModelli)
 
 
                 If modelliAssociatiPattern <> "" Then
