@@ -585,7 +585,7 @@ Public Class Slot_manager
         If (ListBoxSlots.SelectedIndex < 0) Then Return
 
         'Recupero la slot corrente   gruppi
-        Dim indexGroups = -1
+        Dim indexSlot = -1
 
         Try
 
@@ -603,8 +603,8 @@ Public Class Slot_manager
             newGroupName = tmp
 
 
-            ' indexGroups here holds the slot index, used to reselect the slot after the reload.
-            indexGroups = ListBoxSlots.SelectedIndex
+            ' indexSlot holds the slot index, used to reselect the slot after the reload.
+            indexSlot = ListBoxSlots.SelectedIndex
             ' "name$$" splits into three fields (name, no variables, no parameters), the minimum a
             ' group line needs to be listed, and gets the "global" tag by default.
             newGroupName = newGroupName & "$$"
@@ -621,11 +621,11 @@ Public Class Slot_manager
         ButtonLoadData.PerformClick()
 
 
-        'Provo ad aspettare qualche decimo prima di risellezionare il gruppo
-        If Not (indexGroups < 0) Then
+        'Provo ad aspettare qualche decimo prima di risellezionare lo slot
+        If Not (indexSlot < 0) Then
             FunzioniVarie.Wait(200, False)
-            If (ListBoxSlots.Items.Count > indexGroups) Then
-                ListBoxSlots.SelectedIndex = indexGroups
+            If (ListBoxSlots.Items.Count > indexSlot) Then
+                ListBoxSlots.SelectedIndex = indexSlot
             End If
         End If
     End Sub
