@@ -524,7 +524,7 @@ Public Class Slot_manager
         Dim iCol As Integer
 
         iRow = dgv.SelectedCells(0).RowIndex
-        Dim currentColum = dgv.SelectedCells(0).ColumnIndex
+        Dim currentColumn = dgv.SelectedCells(0).ColumnIndex
         For r As Integer = 0 To myLines.Length - 1
             ' Pasting starts at SelectedCells(0). Empty lines are skipped without advancing the
             ' row.
@@ -532,7 +532,7 @@ Public Class Slot_manager
 
                 myCells = myLines(r).Split(vbTab)
 
-                iCol = currentColum
+                iCol = currentColumn
                 For i As Integer = 0 To myCells.GetUpperBound(0)
                     If iCol > dgv.ColumnCount - 1 Then
                         Exit For
