@@ -901,13 +901,13 @@ Public Class Slot_manager
         FLP.Controls.Clear()
         Dim slotEnumerator As StringEnumerator = SlotUtils.saveSlots.GetEnumerator
         While slotEnumerator.MoveNext
-            Dim odl = slotEnumerator.Current
+            Dim slot = slotEnumerator.Current
             ' Shows each stored entry as it is kept, one box per entry. Empty entries are skipped.
-            If odl = "" Then
+            If slot = "" Then
                 Continue While
             End If
             Dim TXR As New RichTextBox()
-            TXR.Text = odl
+            TXR.Text = slot
             TXR.Width = 370
             FLP.Controls.Add(TXR)
         End While
