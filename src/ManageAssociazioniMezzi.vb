@@ -10,10 +10,10 @@ Public Class ManageAssociazioniMezzi
         ' Items are the tag text split on '|', so a stored model is found only when its name
         ' matches an entry exactly, spacing included.
         Modelli.DataSource = mezzi.Split("|"c)
-        Dim associati As Object = Slot_manager.getCurrentAssociati
-        associati_exit = associati
+        Dim associatiCorrenti As Object = Slot_manager.getCurrentAssociati
+        associati_exit = associatiCorrenti
         LabelGruppoMngAssociazione.Text = Slot_manager.getCurrentGroupTag
-        For Each a As Object In associati
+        For Each a As Object In associatiCorrenti
             ' A model absent from the list gives -1 and is skipped, so it stays unticked.
             Dim listItemIndex As Integer = Modelli.Items.IndexOf(a)
             If listItemIndex > -1 Then
