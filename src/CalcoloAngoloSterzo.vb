@@ -9,8 +9,7 @@ Public Class CalcoloAngoloSterzo
 
     Private Sub CalcoloAngoloSterzo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = MetroStyleManager
-        Dim tmpSender As Object = Me
-        FunzioniVarie.cloneFormStyle(tmpSender)
+        FunzioniVarie.cloneFormStyle(Me)
         mui.Load_Traduzioni(Me, lingua, ShowTags)
 
         loadPlaceholders()

@@ -322,7 +322,6 @@ Public Class CurveEditor
     Public Function getSeriesofCurve() As List(Of Curve)
 
         Dim listaCurve As New List(Of Curve)
-        Dim curva
         Dim PointsIndice = 0
         Dim puntiDelGD As Object = New List(Of Point)
 
@@ -332,8 +331,7 @@ Public Class CurveEditor
             ' Rows are split into curves using each series' point count, so the grid must keep the
             ' same order and counts as the chart.
             If puntiDelGD.Count = Chart1.Series(PointsIndice).Points.Count Then
-                curva = New Curve(puntiDelGD)
-                listaCurve.Add(curva)
+                listaCurve.Add(New Curve(puntiDelGD))
                 puntiDelGD = New List(Of Point)
                 PointsIndice = PointsIndice + 1
             End If

@@ -10,8 +10,6 @@ Public Class RemoteSearch
     Private wt4RW As New Diagnostics.Stopwatch     'Timer per task pesanti
     Public Sub RicercaWifi()
         Try
-            Dim TRicerca As Boolean = False
-
             ' Binding fails if port 55555 is already held; that round then ends without results.
             Dim RcvC As New UdpClient(55555)
             Dim RcvE As New System.Net.IPEndPoint(System.Net.IPAddress.Any, 55555)

@@ -14,15 +14,12 @@ Public Class SettingsManager
     End Sub
 
     Private Sub SettingsManager_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim buttonColor As Color = Color.Red
-        Dim buttonColor2 As Color = Color.Black
-
         Button1.Font = New Font(Button1.Font.FontFamily, 11)
         If My.Settings.customLogo = True Then
-            Button1.BackColor = buttonColor
+            Button1.BackColor = Color.Red
 
         Else
-            Button1.BackColor = buttonColor2
+            Button1.BackColor = Color.Black
 
         End If
 
