@@ -350,7 +350,7 @@ Public Class CurveEditor
 
 
         Dim NumSerie As Integer = 0
-        Dim noverv As Integer = e.RowIndex
+        Dim IndicePunto As Integer = e.RowIndex
 
         ' The axis maximum grows to fit a larger typed value before the range check. Only values
         ' below the minimum, or empty cells, are reset to 0.
@@ -376,11 +376,11 @@ Public Class CurveEditor
         ' with the index shifted down by that count.
         If Chart1.Series.Item(0).Points.Count <= e.RowIndex Then
             NumSerie = NumSerie + 1
-            noverv = noverv - Chart1.Series(0).Points.Count
+            IndicePunto = IndicePunto - Chart1.Series(0).Points.Count
         End If
 
-        Chart1.Series(NumSerie).Points.ElementAt(noverv).XValue = XVal
-        Chart1.Series(NumSerie).Points.ElementAt(noverv).YValues = {YVal}
+        Chart1.Series(NumSerie).Points.ElementAt(IndicePunto).XValue = XVal
+        Chart1.Series(NumSerie).Points.ElementAt(IndicePunto).YValues = {YVal}
 
         Chart1.ResetAutoValues()
 
