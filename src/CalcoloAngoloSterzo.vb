@@ -66,18 +66,18 @@ Public Class CalcoloAngoloSterzo
             Dim O As Double = Math.Sqrt((M ^ 2) + (passo ^ 2))
 
 
-            Dim xxx As Double = 0
+            Dim velocitaAngolare As Double = 0
             ' At a 0° angle, M is very large but finite, so both wheels come out close to the
-            ' input speed. O is only 0 when the wheelbase is 0; in that case xxx stays 0 and both
+            ' input speed. O is only 0 when the wheelbase is 0; in that case velocitaAngolare stays 0 and both
             ' wheels show 0.
             If O > 0 Then
-                xxx = velocitaIngresso / O
+                velocitaAngolare = velocitaIngresso / O
             End If
 
-            ' With input 1000 and track 50, xxx ≈ 7.07, so the inner wheel is 75 × 7.07 ≈ 530 and
+            ' With input 1000 and track 50, velocitaAngolare ≈ 7.07, so the inner wheel is 75 × 7.07 ≈ 530 and
             ' the outer is 125 × 7.07 ≈ 884. At 90° M is 0, so the inner value is negative.
-            Dim RpmSinistra As Double = (M - (carreggiata / 2)) * xxx
-            Dim RpmDestra As Double = (M + (carreggiata / 2)) * xxx
+            Dim RpmSinistra As Double = (M - (carreggiata / 2)) * velocitaAngolare
+            Dim RpmDestra As Double = (M + (carreggiata / 2)) * velocitaAngolare
 
             ' The sign of the angle only chooses which side is inner. The magnitudes come from the
             ' absolute angle.
@@ -127,10 +127,10 @@ Public Class CalcoloAngoloSterzo
         Dim t As New Task(Sub()
                               Dim valoreCorrente As Integer
                               Try
-                                  Dim ctask1 As String = target.Text
+                                  Dim testoCorrente As String = target.Text
                                   ' If the label text is not a whole number, the task ends without
                                   ' animating.
-                                  valoreCorrente = ctask1
+                                  valoreCorrente = testoCorrente
                               Catch
                                   Exit Sub
                               End Try
