@@ -46,12 +46,12 @@ Public Class SettingsManager
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim path As String = Application.StartupPath + "/Icons/"
-        Dim DialogResult As DialogResult
-        DialogResult = Form1.OpenFileDialogLogo.ShowDialog
-        If My.Settings.customLogo = True AndAlso DialogResult = DialogResult.OK Then
+        Dim logoDialogResult As DialogResult
+        logoDialogResult = Form1.OpenFileDialogLogo.ShowDialog
+        If My.Settings.customLogo = True AndAlso logoDialogResult = DialogResult.OK Then
             Form1.PictureBoxLogo.BackgroundImage = My.Resources.LOGOALDERIO
         End If
-        If DialogResult = DialogResult.OK Then
+        If logoDialogResult = DialogResult.OK Then
 
             Dim filePath As String = Form1.OpenFileDialogLogo.FileName
             Dim img As Image
