@@ -40,7 +40,7 @@ Public Class Form2
                         ' the fourth are ignored. Missing argument or icon fields count as empty.
                         Dim sData As String() = Sline.Split("|"c)
                         Dim sLabel As String = sData(0)
-                        Dim sType As String = sData(1)
+                        Dim sProgram As String = sData(1)
                         Dim sCmd As String = If(sData.Length > 2, sData(2), "")
                         Dim sIcon As String = If(sData.Length > 3, sData(3), "")
                         'Button per start comando
@@ -51,11 +51,11 @@ Public Class Form2
                         End If
                         CmdPanel.Controls.Add(btn)
                         container.Controls.Add(CmdPanel)
-                        ' Each button captures the sType and sCmd of its own line, because they
+                        ' Each button captures the sProgram and sCmd of its own line, because they
                         ' are declared inside the loop. A failed start only shows the message.
                         AddHandler btn.Click, Sub()
                                                   Try
-                                                      Process.Start(sType, sCmd)
+                                                      Process.Start(sProgram, sCmd)
                                                   Catch ex As Exception
                                                       MsgBox(ex.Message)
                                                   End Try
