@@ -7,18 +7,18 @@ Partial Public Class Form1
     ''' </summary>
     Public Function clonePrototype(gb As GroupBox) As Control
         Try
-            Dim button As Object = CtrlCloneTst.ControlFactory.CloneCtrl(gb)
+            Dim gbClone As Object = CtrlCloneTst.ControlFactory.CloneCtrl(gb)
             For Each ctrl In gb.Controls
-                Dim prova = CtrlCloneTst.ControlFactory.CloneCtrl(ctrl)
+                Dim ctrlClone = CtrlCloneTst.ControlFactory.CloneCtrl(ctrl)
                 ' Borderless buttons get their zero border width set again on the clone.
                 If TypeOf ctrl Is Button AndAlso ctrl.FlatAppearance.BorderSize = 0 Then
-                    prova.FlatAppearance.BorderSize = 0
+                    ctrlClone.FlatAppearance.BorderSize = 0
                 End If
-                button.Controls.add(prova)
+                gbClone.Controls.add(ctrlClone)
             Next
-            button.visible = True
+            gbClone.visible = True
 
-            Return button
+            Return gbClone
         Catch ex As Exception
             AggiornaLog(ex)
         End Try
