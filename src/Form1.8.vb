@@ -25,19 +25,19 @@ Partial Public Class Form1
         Dim righeInt As String = String.Join(separatore, cols)
 
         'Costruisco tutte le righe delle variabili
-        Dim bodyMail As String = ""
+        Dim body As String = ""
 
         For Each row In dg.Rows
 
-            Dim rowCels As List(Of String) = New List(Of String)
+            Dim rowCells As List(Of String) = New List(Of String)
             For Each cell In row.Cells
                 ' A value holding the separator, a quote or a line break is quoted, its quotes doubled.
                 Dim testo As String = If(IsNothing(cell.Value), "", CStr(cell.Value))
                 If testo.IndexOfAny((separatore & """" & vbCrLf).ToCharArray) >= 0 Then testo = """" & testo.Replace("""", """""") & """"
-                rowCels.Add(testo)
+                rowCells.Add(testo)
             Next
             ' Each row starts with a line break, so none follows the last row.
-            bodyMail += vbCrLf & String.Join(separatore, rowCels)
+            body += vbCrLf & String.Join(separatore, rowCells)
 
         Next
 
@@ -62,7 +62,7 @@ Partial Public Class Form1
 
             Dim writer As System.IO.StreamWriter
             writer = New System.IO.StreamWriter(dirname + "\export" + nome + ".csv")
-            writer.Write(testata + vbCrLf + datatext + vbCrLf + righeInt & bodyMail)
+            writer.Write(testata + vbCrLf + datatext + vbCrLf + righeInt & body)
             writer.Close()
 
             MsgBox(Language.mui.Get_String_From_Tag("TAG311", "Esportazione avvenuta con successo "))
