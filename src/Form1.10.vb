@@ -36,8 +36,8 @@ Partial Public Class Form1
             ' For progress bars, extra holds "min&max", e.g. "0&100" gives limits {0, 100}; without
             ' that pair the bar takes the Integer range. Otherwise the full ULong range stays.
             If Type = "prg" Then
-                Dim z() As String = extra.Split("&")
-                If Not IsNothing(z) AndAlso z.Length > 1 AndAlso IsNumeric(z(0)) AndAlso IsNumeric(z(1)) Then limits = {z(0), z(1)} Else limits = {0, Integer.MaxValue}
+                Dim minMax() As String = extra.Split("&")
+                If Not IsNothing(minMax) AndAlso minMax.Length > 1 AndAlso IsNumeric(minMax(0)) AndAlso IsNumeric(minMax(1)) Then limits = {minMax(0), minMax(1)} Else limits = {0, Integer.MaxValue}
             End If
             molt = getMultiplier(mlt)
             sAtString = _atStr
@@ -63,8 +63,8 @@ Partial Public Class Form1
         Public Sub setCursor(show As Boolean)
             Try
                 control.Parent.ForeColor = IIf(show, Color.GreenYellow, Color.Black)
-                Dim x As Object = findControl(control.Parent, "_cursor", True)
-                If Not IsNothing(x) Then x.visible = show
+                Dim cursorCtrl As Object = findControl(control.Parent, "_cursor", True)
+                If Not IsNothing(cursorCtrl) Then cursorCtrl.visible = show
             Catch ex As Exception
                 AggiornaLog(ex)
             End Try
