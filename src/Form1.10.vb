@@ -75,8 +75,7 @@ Partial Public Class Form1
         ''' </summary>
         Public Function getseparator() As String
             Dim number As Double = 1.5
-            Dim str = number.ToString()
-            Return str.Substring(1, 1)
+            Return number.ToString().Substring(1, 1)
         End Function
 
         Friend ReadOnly Property isVisible() As Boolean

@@ -12,7 +12,6 @@ Partial Public Class Form1
 
         Dim testata As String = LabelMatricola.Text & " " & LabelSeriesModel.Text
 
-        Dim intestazione As New Text.StringBuilder
         Dim separatore As String = ";"
 
         'Costruisco la prima riga contenente le intestazioni
