@@ -500,10 +500,10 @@ Partial Public Class Form1
                     stringa_ver_hw = VERSIONI_HW(ver_hw)
                 End If
 
-                rx = TALRATIX_getVal(firwmare_H.Address, Nothing, 5000)
+                rx = TALRATIX_getVal(firmware_H.Address, Nothing, 5000)
                 If rx.Errore Then canDataErrors = True
                 frmw_H_XX = rx.Valore
-                rx = TALRATIX_getVal(firwmare_L.Address, Nothing, 5000)
+                rx = TALRATIX_getVal(firmware_L.Address, Nothing, 5000)
                 If rx.Errore Then canDataErrors = True
                 frmw_L_XX = rx.Valore
 
@@ -548,7 +548,7 @@ Partial Public Class Form1
                 End If
             End If
             ' The labels are filled even after read errors, so partial data stays visible.
-            LabelHWFwVersion.Text = hw_version.Name & ": " & stringa_ver_hw & "       " & firwmare_H.Name & ": " & stringa_frmw_H_L & "      UID    " & iECURequestedLEFID
+            LabelHWFwVersion.Text = hw_version.Name & ": " & stringa_ver_hw & "       " & firmware_H.Name & ": " & stringa_frmw_H_L & "      UID    " & iECURequestedLEFID
             LabelSeriesModel.Text = categoria_fw.Name & ": " & stringa_cat_fw & "       " & modello.Name & ": " & stringa_md
             LabelMatricola.Text = matricola_H.Name & ": " & rx_Matricola
             If canDataErrors Then

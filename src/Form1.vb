@@ -67,8 +67,8 @@ Partial Public Class Form1
     Public hw_version As NetVariable
     Public categoria_fw As NetVariable
     Public modello As NetVariable
-    Public firwmare_H As NetVariable
-    Public firwmare_L As NetVariable
+    Public firmware_H As NetVariable
+    Public firmware_L As NetVariable
     Public password_lv0 As NetVariable
     Public password_lv1 As NetVariable
     Public matricola_H As NetVariable

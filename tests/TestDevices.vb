@@ -69,7 +69,7 @@ Public Module TestDevices
     ''' then altri (lines address=value).</summary>
     Public Function registriEcu(f As Form1, ParamArray altri As String()) As String()
         Return {f.password_lv0.Address & "=0", f.password_lv1.Address & "=0", f.hw_version.Address & "=2",
-                f.firwmare_H.Address & "=258", f.firwmare_L.Address & "=772", f.categoria_fw.Address & "=1",
+                f.firmware_H.Address & "=258", f.firmware_L.Address & "=772", f.categoria_fw.Address & "=1",
                 f.modello.Address & "=3", f.matricola_H.Address & "=1", f.matricola_L.Address & "=2"}.Concat(altri).ToArray()
     End Function
 
