@@ -25,12 +25,12 @@ Partial Public Class Form1
     ''' Visual Basic checks integer overflow by default, so adding past 2,147,483,647 throws
     ''' OverflowException unless the project turns that check off.
     ''' </summary>
-    Public trx As Integer 'Define the Transmitted packets
+    Public trx As Integer 'Define the Received packets
     ''' <summary>
     ''' This counter has the same Integer limit as trx: it throws OverflowException past
     ''' 2,147,483,647 while overflow checks are on.
     ''' </summary>
-    Public ttx As Integer 'Define the Received packets
+    Public ttx As Integer 'Define the Transmitted packets
     ''' <summary>
     ''' This WebClient starts as Nothing.
     ''' </summary>
