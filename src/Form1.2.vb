@@ -255,8 +255,8 @@ Partial Public Class Form1
                             ' Everything after the first "|" is the payload. For "A|B|C" the
                             ' payload is "B|C", and removing "|B|C" from the line leaves "A"
                             ' as the menu text.
-                            alarm.stacktrace = current_line.Substring(current_line.IndexOf("|") + 1)
-                            Dim fullhierarchyname As String = current_line.Replace("|" & alarm.stacktrace, "")
+                            alarm.dettagli = current_line.Substring(current_line.IndexOf("|") + 1)
+                            Dim fullhierarchyname As String = current_line.Replace("|" & alarm.dettagli, "")
                             AlarmToolstripMenu.DropDownItems.Add(fullhierarchyname)
                             ' Each line gets its own parser object, and its click handler is
                             ' bound to the item just added, i.e. the last in the collection.
@@ -317,8 +317,8 @@ Partial Public Class Form1
                                 Continue Do
                             End If
 
-                            extra_btn.item_name = current_line.Substring(current_line.IndexOf("|") + 1)
-                            Dim fullhierarchyname As String = current_line.Replace("|" & extra_btn.item_name, "")
+                            extra_btn.comando = current_line.Substring(current_line.IndexOf("|") + 1)
+                            Dim fullhierarchyname As String = current_line.Replace("|" & extra_btn.comando, "")
                             ExtraToolStripMenuItem.DropDownItems.Add(fullhierarchyname)
                             AddHandler ExtraToolStripMenuItem.DropDownItems(ExtraToolStripMenuItem.DropDownItems.Count - 1).Click, AddressOf extra_btn.clickHandler
                         Loop
