@@ -512,8 +512,7 @@ Partial Public Class Form1
 
                 ElseIf type = "curve" Then
 
-                    Dim buttonCell As New DataGridViewButtonCell()
-                    Dim rowButton As DataGridViewButtonCell = buttonCell
+                    Dim rowButton As New DataGridViewButtonCell()
                     rowButton.Value = Language.mui.Get_String_From_Tag("TAG297", "Modifica")
 
                     ' The tag holds four slots; slot 0 carries the delegate that opens the curve
