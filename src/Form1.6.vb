@@ -85,7 +85,7 @@ Partial Public Class Form1
                 End If
                 ' A row with fewer than three fields throws here. The catch logs it and the load
                 ' returns False, with the lists already partly filled.
-                If (sectionVisible(r(1).ToString)) Then
+                If (sectionVisible(r(1))) Then
                     ListBoxVarSection.Items.Add(r(0))
                 End If
 
@@ -264,7 +264,7 @@ Partial Public Class Form1
     End Sub
     Public Function getSlotDetailsFromName(sName As String) As String()
         ' A name without the separator gives one element, so the slot is treated as type 0.
-        Return sName.ToString.Split(New String() {"#separatoreacaso#"}, StringSplitOptions.None)
+        Return sName.Split(New String() {"#separatoreacaso#"}, StringSplitOptions.None)
     End Function
     '* Metodo abilitazione slots in funzione della modalita di connessione
     Sub mngSlotEnableByCommType()

@@ -350,7 +350,7 @@ Partial Public Class Form1
                     ' The ID is saved as hex with optional spaces, so "1A 2B" gives 6699. A field
                     ' that is not valid hex throws, which aborts the whole load and returns False,
                     ' and the Finally block still restores the UI.
-                    Dim resvID As String = Convert.ToInt32(xt(0).ToString().Replace(" ", ""), 16)
+                    Dim resvID As String = Convert.ToInt32(xt(0).Replace(" ", ""), 16)
                     Dim resVName = xt(1)
                     Dim resVSect As String = 0
                     Dim resVSectIndex As String = 1
@@ -411,7 +411,7 @@ Partial Public Class Form1
                     If xt.Length < 2 Then Continue For
                     ' xt(0) is overwritten with the decimal form of the parsed ID before it is
                     ' converted to UInt32.
-                    xt(0) = Convert.ToInt32(xt(0).ToString().Replace(" ", ""), 16)
+                    xt(0) = Convert.ToInt32(xt(0).Replace(" ", ""), 16)
                     If Not IsNumeric(xt(0)) Then Continue For
 
                     Dim resID As UInt32 = xt(0)
