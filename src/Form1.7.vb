@@ -352,45 +352,45 @@ Partial Public Class Form1
                     ' and the Finally block still restores the UI.
                     Dim resvID As String = Convert.ToInt32(xt(0).Replace(" ", ""), 16)
                     Dim resVName = xt(1)
-                    Dim resVSect As String = 0
-                    Dim resVSectIndex As String = 1
-                    Dim resLotto As String = ""
-                    Dim resArrayIndex = "0"
-                    Dim resDesc As String = ""
-                    Dim resLuaCallback As String = ""
-                    Dim resGroup As String = ""
-                    Dim resDefault As String = "0"
+                    Dim resType As String = 0
+                    Dim resMolt As String = 1
+                    Dim resXtra As String = ""
+                    Dim resHidden = "0"
+                    Dim resUM As String = ""
+                    Dim resHelpLink As String = ""
+                    Dim resOffset As String = ""
+                    Dim resVarType As String = "0"
 
-                    If Not IsNumeric(resvID) Or Not IsNumeric(resVSect) Then Continue For
+                    If Not IsNumeric(resvID) Or Not IsNumeric(resType) Then Continue For
                     If xt.Length > 2 Then
                         'retro compatibiltà con primo salvataggio
-                        resVSect = xt(2)
+                        resType = xt(2)
                     End If
                     If xt.Length > 3 Then
-                        resVSectIndex = xt(3)
+                        resMolt = xt(3)
                     End If
                     If xt.Length > 4 Then
-                        resArrayIndex = xt(4)
+                        resHidden = xt(4)
                     End If
                     If xt.Length > 5 Then
-                        resLotto = xt(5)
+                        resXtra = xt(5)
                     End If
                     If xt.Length > 6 Then
-                        resDesc = xt(6)
+                        resUM = xt(6)
                     End If
                     If xt.Length > 7 Then
-                        resLuaCallback = xt(7).Replace("?", "#")
+                        resHelpLink = xt(7).Replace("?", "#")
                     End If
                     If xt.Length > 8 Then
-                        resGroup = xt(8)
+                        resOffset = xt(8)
                     End If
-                    ' Field 9 is not read here. The default value that selects the variable type
-                    ' sits at field 10.
+                    ' Field 9 is not read here. The index that selects the variable type sits at
+                    ' field 10.
                     If xt.Length > 10 Then
-                        resDefault = xt(10)
+                        resVarType = xt(10)
                     End If
 
-                    appendVar(resvID, resVName, resVSect, resVSectIndex, resArrayIndex, resLotto, resDesc, resLuaCallback, resGroup, getVarType(resDefault))
+                    appendVar(resvID, resVName, resType, resMolt, resHidden, resXtra, resUM, resHelpLink, resOffset, getVarType(resVarType))
 
                 Next
             End If
@@ -417,47 +417,47 @@ Partial Public Class Form1
                     Dim resID As UInt32 = xt(0)
                     Dim resName = xt(1)
 
-                    Dim resDataDim As String = 1
-                    Dim resDataSign As String = 0
-                    Dim resMultiplier As String = ""
+                    Dim resMolt As String = 1
+                    Dim resHidden As String = 0
+                    Dim resXtra As String = ""
+                    Dim resUM As String = ""
+                    Dim resType As String = ""
+                    Dim resHelpLink As String = ""
                     Dim resOffset As String = ""
-                    Dim resHex As String = ""
-                    Dim resDesc As String = ""
-                    Dim resLuaCallback As String = ""
-                    Dim resMU As String = ""
-                    Dim resGroup As String = ""
+                    Dim resNotes As String = ""
+                    Dim resVarType As String = ""
 
 
                     If xt.Length > 2 Then
-                        resHex = xt(2)
+                        resType = xt(2)
                     End If
                     If xt.Length > 3 Then
-                        resDataDim = xt(3)
+                        resMolt = xt(3)
                     End If
                     If xt.Length > 4 Then
-                        resDataSign = xt(4)
+                        resHidden = xt(4)
                     End If
                     If xt.Length > 5 Then
-                        resMultiplier = xt(5)
+                        resXtra = xt(5)
                     End If
                     If xt.Length > 6 Then
-                        resOffset = xt(6)
+                        resUM = xt(6)
                     End If
                     If xt.Length > 7 Then
-                        resDesc = xt(7).Replace("?", "#")
+                        resHelpLink = xt(7).Replace("?", "#")
                     End If
                     If xt.Length > 8 Then
-                        resLuaCallback = xt(8)
+                        resOffset = xt(8)
                     End If
                     If xt.Length > 9 Then
-                        resMU = xt(9)
+                        resNotes = xt(9)
                     End If
                     If xt.Length > 10 Then
-                        resGroup = xt(10)
+                        resVarType = xt(10)
                     End If
 
 
-                    appendPar(resID, resName, resHex, resDataDim, resDataSign, resMultiplier, resOffset, resDesc, resLuaCallback, resMU, resGroup)
+                    appendPar(resID, resName, resType, resMolt, resHidden, resXtra, resUM, resHelpLink, resOffset, resNotes, resVarType)
 
                 Next
 
