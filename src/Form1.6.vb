@@ -35,8 +35,8 @@ Partial Public Class Form1
                 MetroFramework.MetroMessageBox.Show(Me, Language.mui.Get_String_From_Tag("TAG315", "Il LEF scelto non è supportato per la modalità di connessione attuale!"), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End If
-            Dim lines As String() = allLines(1).Split("$")
-            If lines.Length > 4 Then
+            Dim firstRowFields As String() = allLines(1).Split("$")
+            If firstRowFields.Length > 4 Then
                 ' Field 4 of the first data row holds the model links, e.g. "A:x,y;B:z" links x
                 ' and y to A and z to B. Empty names after a comma are skipped.
                 Dim allModelsAttachedStr As String = allLines(1).Split("$")(4)
@@ -156,13 +156,13 @@ Partial Public Class Form1
     End Sub
     Sub TeamViewerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TeamViewerToolStripMenuItem.Click
         Try
-            Dim d As New IO.DirectoryInfo(SupportLocalDir)
-            Dim m As IO.FileInfo() = Nothing
-            If d.Exists Then
-                m = d.GetFiles("Supremo*.exe")
+            Dim supportDir As New IO.DirectoryInfo(SupportLocalDir)
+            Dim supportExes As IO.FileInfo() = Nothing
+            If supportDir.Exists Then
+                supportExes = supportDir.GetFiles("Supremo*.exe")
             End If
-            If System.IO.Directory.Exists(SupportLocalDir) AndAlso Not IsNothing(m) AndAlso m.Length > 0 Then
-                Process.Start(m(0).FullName)
+            If System.IO.Directory.Exists(SupportLocalDir) AndAlso Not IsNothing(supportExes) AndAlso supportExes.Length > 0 Then
+                Process.Start(supportExes(0).FullName)
             Else
                 ' A call with both arguments Nothing reports the failure instead of starting
                 ' another download; only a real menu click downloads.
@@ -379,7 +379,7 @@ Partial Public Class Form1
         My.Settings.Save()
     End Sub
     Private Sub ImpostaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImpostaToolStripMenuItem.Click
-        Dim ADI = Application.StartupPath + "/Icons/"
+        Dim iconsDir = Application.StartupPath + "/Icons/"
         Dim dr As DialogResult = OpenFileDialogLogo.ShowDialog()
         If My.Settings.customLogo AndAlso dr = Windows.Forms.DialogResult.OK Then
             PictureBoxLogo.BackgroundImage = My.Resources.LOGOALDERIO
@@ -395,7 +395,7 @@ Partial Public Class Form1
             End Try
             Try
                 ' The change only shows after a restart, as the message below says.
-                bmp.Save(ADI + "customLogo2")
+                bmp.Save(iconsDir + "customLogo2")
             Catch ex As Exception
                 MsgBox("Impossibile salvare (risorsa occupata), errore: " + ex.Message)
             End Try
