@@ -76,7 +76,7 @@ Partial Public Class Form1
             Dim sAlarmActive As String = ""
             Dim sAlarmDEActive As String = ""
             Dim cc As TALRATIX_CAN_COMM.TALRATIX_MSG_RESULT
-            Dim q As Integer
+            Dim summaryFlag As Integer
             Dim b As Boolean
             Dim sTrace As String
             Dim bErr As Boolean = False
@@ -103,8 +103,8 @@ Partial Public Class Form1
                 valore = cc.Valore
                 ' Bit 15 of the first alarm word is the summary flag: it alone drives
                 ' PanelAlarmActive, whatever text the other bits produce.
-                q = (valore >> 15) And 1
-                b = q And 1
+                summaryFlag = (valore >> 15) And 1
+                b = summaryFlag And 1
                 LabelActiveAlarm.Text = ""
 
                 ' Bits 14 to 0 each select alarmMatrix(i), scanned high to low, so the label lists
@@ -165,7 +165,7 @@ Partial Public Class Form1
                 ' Every appended alarm ends with the five-character separator, so any longer text
                 ' has its trailing one cut off.
                 If LabelActiveAlarm.Text.Length > 5 Then LabelActiveAlarm.Text = LabelActiveAlarm.Text.Substring(0, LabelActiveAlarm.Text.Length - sSep.Length)
-                PanelAlarmActive.Visible = q = 1
+                PanelAlarmActive.Visible = summaryFlag = 1
 
             End If
 
