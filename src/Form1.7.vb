@@ -99,12 +99,12 @@ Partial Public Class Form1
         For i As Integer = 0 To ListBoxParSection.Items.Count - 1
             ListBoxParSection.SelectedIndex = i
 
-            For comp As Integer = 0 To DataGridViewPar.Rows.Count - 1
+            For rowIndex As Integer = 0 To DataGridViewPar.Rows.Count - 1
                 ' The match is a case-insensitive substring test on column 1. Empty cells are
                 ' skipped.
-                If Not IsDBNull(DataGridViewPar.Rows(comp).Cells(1).Value) Then
-                    If DataGridViewPar.Rows(comp).Cells(1).Value.ToString.ToLower().Contains(searchString) Then
-                        result_list.Add(New Tuple(Of Integer, Integer)(i, comp))
+                If Not IsDBNull(DataGridViewPar.Rows(rowIndex).Cells(1).Value) Then
+                    If DataGridViewPar.Rows(rowIndex).Cells(1).Value.ToString.ToLower().Contains(searchString) Then
+                        result_list.Add(New Tuple(Of Integer, Integer)(i, rowIndex))
                     End If
                 End If
             Next
@@ -476,7 +476,7 @@ Partial Public Class Form1
 
     Function salvaSalvataggio(index As Integer) As Boolean
         Try
-            Dim part1 As String = "Slot " & index
+            Dim slotText As String = "Slot " & index
 
             If index < 0 Then
 
@@ -491,12 +491,12 @@ Partial Public Class Form1
 
                 ' A new slot is the header "name|0|0" followed by a line "Group$$", so both the
                 ' variable and the parameter sections start empty.
-                part1 = new_save_name & "|0|0"
-                part1 &= FunzioniVarie.newLineChar(part1) & "Group$$"
+                slotText = new_save_name & "|0|0"
+                slotText &= FunzioniVarie.newLineChar(slotText) & "Group$$"
 
                 ' Slots are kept encrypted in saveSlots and written back to the database after
                 ' every change.
-                saveSlots.Add(crp.EncryptData(part1))
+                saveSlots.Add(crp.EncryptData(slotText))
                 writeSlotsToDB()
 
                 Return True
@@ -504,13 +504,13 @@ Partial Public Class Form1
                 ' Only the first line (the slot header) of the stored slot is kept. Everything
                 ' else is replaced by the current contents of current_vpar_slots, one entry per
                 ' line.
-                part1 = FunzioniVarie.splitLines(crp.DecryptData(saveSlots.Item(index)))(0).Trim(vbCr).Trim(vbLf)
+                slotText = FunzioniVarie.splitLines(crp.DecryptData(saveSlots.Item(index)))(0).Trim(vbCr).Trim(vbLf)
 
                 For Each var In current_vpar_slots
-                    part1 &= FunzioniVarie.newLineChar(part1) & var
+                    slotText &= FunzioniVarie.newLineChar(slotText) & var
                 Next
 
-                saveSlots.Item(index) = crp.EncryptData(part1)
+                saveSlots.Item(index) = crp.EncryptData(slotText)
                 writeSlotsToDB()
 
                 Return True
