@@ -247,7 +247,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonVarHelpPrototype_Click(sender As Object, e As EventArgs) Handles ButtonVarHelpPrototype.Click
-        navigateBrowser(SplitContainerVarManual, WebBrowserVarHelp, Sub() WebBrowserVarHelp.Navigate(Application.StartupPath & "/Manual_" & lingua & "\schematics\"))
+        navigateBrowser(SplitContainerVarManual, WebBrowserVarHelp, Sub() WebBrowserVarHelp.Navigate(Application.StartupPath & "/Manual_" & lingua & VAR_HELP_PATH))
     End Sub
 
 #Region "updateRefreshGui"
