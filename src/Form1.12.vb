@@ -3,9 +3,6 @@ Partial Public Class Form1
 
 #Region "Parametri: lettura, scrittura, curve"
 
-    ''' <summary>The delegate that a curve cell keeps in Tag(0): it gets Tag(1) and the row and gives the new Tag(1).</summary>
-    Public Delegate Function d(Of T1, T2, TResult)(arg1 As T1, arg2 As T2) As TResult
-
     ''' <summary>Set while setParValue writes a cell, so that the change is not taken for an edit.</summary>
     Private parInScrittura As Boolean = False
 

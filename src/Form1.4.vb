@@ -518,7 +518,7 @@ Partial Public Class Form1
                     ' The tag holds four slots; slot 0 carries the delegate that opens the curve
                     ' editor.
                     rowButton.Tag = New Object(3) {}
-                    rowButton.Tag(0) = New d(Of String, DataGridViewRow, String)(AddressOf editCurve) 'delegato chreato sulla funzione
+                    rowButton.Tag(0) = New Func(Of String, DataGridViewRow, String)(AddressOf editCurve) 'delegato chreato sulla funzione
                     DataGridViewPar.Item(ColumnValue.Index, DataGridViewPar.Rows.Count - 1) = rowButton
 
                 Else
