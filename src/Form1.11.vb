@@ -12,7 +12,7 @@ Partial Public Class Form1
             readIDs.Clear()
             FlowLayoutPanelVariabili.Controls.Clear()
             DataGridViewPar.Rows.Clear()
-            If __caricaSalvataggioMacchina(SlotUtils.saveSlots(index)) Then
+            If caricaSalvataggioMacchina(SlotUtils.saveSlots(index)) Then
                 enableSlotActions(index)
             Else
                 enableSlotActions()
@@ -58,7 +58,7 @@ Partial Public Class Form1
         If sender.SelectedIndex < 0 Then Exit Sub
         For Each riga As String In current_vpar_slots
             If riga.Split("$")(0) = sender.SelectedItem.ToString Then
-                __caricaSalvataggio(riga, sender)
+                caricaSalvataggio(riga, sender)
                 Exit For
             End If
         Next
@@ -234,7 +234,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>The remove button of a variable box: the box leaves the panel and is no longer read.</summary>
-    Public Sub newitem_clicc(sender As Object, e As EventArgs)
+    Public Sub newItem_Click(sender As Object, e As EventArgs)
         Dim box As Control = sender.Parent
         readIDs.RemoveAll(Function(x) Not IsNothing(x.getControl) AndAlso box.Contains(x.getControl))
         FlowLayoutPanelVariabili.Controls.Remove(box)

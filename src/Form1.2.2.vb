@@ -114,8 +114,8 @@ Partial Public Class Form1
             fsize = Math.Round(sfile.Length / 1024).ToString()
             Dim fline As String = File.ReadAllText(sfile.FullName)
             If (checkSlotDuplicate(fline)) Then
-                ' Only files that __caricaSalvataggioMacchina accepts become slots.
-                If (__caricaSalvataggioMacchina(fline, True)) Then
+                ' Only files that caricaSalvataggioMacchina accepts become slots.
+                If (caricaSalvataggioMacchina(fline, True)) Then
                     SlotUtils.saveSlots.Add(fline)
                 End If
             End If
@@ -131,7 +131,7 @@ Partial Public Class Form1
                 Dim fline As String = File.ReadAllText(OpenFD.FileName)
                 ' A declined replacement ends the import with no change and no menu rebuild.
                 If (checkSlotDuplicate(fline)) Then
-                    If (__caricaSalvataggioMacchina(fline, True)) Then
+                    If (caricaSalvataggioMacchina(fline, True)) Then
                         SlotUtils.saveSlots.Add(fline)
                         SlotUtils.writeSlotsToDB()
                     End If

@@ -415,7 +415,7 @@ Partial Public Class Form1
             End If
 
             readIDs.Add(New NetVariable(localuicounter, display_name, address, valueControl, type, molt, xtra, offset, varType))
-            If Not IsNothing(removeButton) Then AddHandler removeButton.Click, AddressOf newitem_clicc
+            If Not IsNothing(removeButton) Then AddHandler removeButton.Click, AddressOf newItem_Click
 
             FlowLayoutPanelVariabili.Controls.Add(newItem)
 

@@ -4,7 +4,7 @@ Imports Microsoft.Win32
 Partial Public Class Form1
     Inherits MetroFramework.Forms.MetroForm
 
-    Function __caricaSalvataggioMacchina(saved_slot As String, Optional xIgnoreTypeCheck As Boolean = False) As Boolean
+    Function caricaSalvataggioMacchina(saved_slot As String, Optional xIgnoreTypeCheck As Boolean = False) As Boolean
         Try
             Dim lefName As String = getModel()
             ListBoxParSection.Items.Clear()

@@ -315,7 +315,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Function __caricaSalvataggio(saved_slot As String, Optional sender As Control = Nothing) As Boolean
+    Function caricaSalvataggio(saved_slot As String, Optional sender As Control = Nothing) As Boolean
         Dim result As Boolean = False
 
         Try

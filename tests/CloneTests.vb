@@ -71,7 +71,7 @@ Public Class CloneTests
                          Try
                              f.allowMaster = True : f.allowService = True : f.allowMasterVerbose = False
                              Gestione_device.commMode = Gestione_device.COMM_CHANNEL.PEAK
-                             Assert.True(f.__caricaSalvataggioMacchina(slotClone, True))
+                             Assert.True(f.caricaSalvataggioMacchina(slotClone, True))
                              File.WriteAllLines(luf, {"768=1", "800=1"})
                              TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = luf
                              File.WriteAllLines(lexcom, {"768=7", "800=7"})

@@ -30,7 +30,7 @@ Public Class ParTests
                              TALRATIX_CAN_COMM.TALRATIX_LOCAL_FILE = file
                              f.allowMaster = True : f.allowMasterVerbose = False
                              Gestione_device.commMode = Gestione_device.COMM_CHANNEL.PEAK
-                             Assert.True(f.__caricaSalvataggio(SEZIONE, f.ListBoxParSection))
+                             Assert.True(f.caricaSalvataggio(SEZIONE, f.ListBoxParSection))
                              body(f, file)
                          Finally
                              f.stopTimer()

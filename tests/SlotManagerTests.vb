@@ -66,7 +66,7 @@ Public Class SlotManagerTests
                        Assert.Equal("x08 - Intero senza segno", sm.DataGridViewVar.Rows(0).Cells(10).Value)
                        Assert.Equal("Soglia", sm.DataGridViewPar.Rows(0).Cells(1).Value)
                        ' and the main window lists the group as a section
-                       Assert.True(f.__caricaSalvataggioMacchina(SlotUtils.saveSlots(0), True))
+                       Assert.True(f.caricaSalvataggioMacchina(SlotUtils.saveSlots(0), True))
                        Assert.Equal("Motore", f.ListBoxVarSection.Items(0))
                    End Sub)
     End Sub
@@ -89,7 +89,7 @@ Public Class SlotManagerTests
 
                        Assert.Equal("Base$0100|A|text|1|0||||0||0|#$$global$pompe:AC MVC,AC HVC", righe(0)(1))
                        Assert.Equal(Drawing.Color.Green, sm.TreeView1.Nodes("pompe").BackColor)
-                       Assert.True(f.__caricaSalvataggioMacchina(SlotUtils.saveSlots(0), True))
+                       Assert.True(f.caricaSalvataggioMacchina(SlotUtils.saveSlots(0), True))
                        Assert.Equal({"AC MVC", "AC HVC"}, f.getModelliAssociati("pompe"))
                    End Sub)
     End Sub

@@ -96,7 +96,7 @@ Public Class SlotTests
                                             "Modello$0104|C|text|1|0|||||||#$$t1")
                              Dim vede = Function(master As Boolean, service As Boolean, verbose As Boolean) As String
                                             f.allowMaster = master : f.allowService = service : f.allowMasterVerbose = verbose
-                                            Assert.True(f.__caricaSalvataggioMacchina(raw, True))
+                                            Assert.True(f.caricaSalvataggioMacchina(raw, True))
                                             Return String.Join(" ", items(f.ListBoxVarSection))
                                         End Function
                              ' not connected: no model, so the tagged section is left out

@@ -42,7 +42,7 @@ Public Class WacTests
                              Assert.Equal("127.0.0.1", f.ComboBoxWACIP.Items(0))
                              Assert.EndsWith(": 65538", f.LabelMatricola.Text)
                              ' a parameter (address &H64) read through the gateway
-                             Assert.True(f.__caricaSalvataggio("Param$$64|P|text|1|0||||0||2$global", f.ListBoxParSection))
+                             Assert.True(f.caricaSalvataggio("Param$$64|P|text|1|0||||0||2$global", f.ListBoxParSection))
                              f.readPar(f.DataGridViewPar.Rows(0))
                              Assert.Equal(7D, CDec(f.DataGridViewPar.Rows(0).Cells(f.ColumnValue.Index).Value))
                          Finally
